@@ -28,6 +28,9 @@ Friend Class DashboardForm
     'PROGETTI CHIUSI
     Private _counter_closed As Integer = 0
 
+    Private Const sFORMAT_VALUTE_GRID As String = "N2"
+    Private Const sFORM_TITLE_STATISTICS As String = "STATISTICS"
+
 #End Region
 
 

@@ -27,6 +27,9 @@ Friend NotInheritable Class Enums
         Day
         Week
         Month
+        Unknown
+        UpToDate
+        UpdateAvailable
     End Enum
     Friend Enum TimeScale As Integer
         Minutes

@@ -82,10 +82,10 @@ Class FastInputForm
         Application.DoEvents()
         tbITEMS.Select()
     End Sub
-    Private Sub FORMCLOSED(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FORM_CLOSED(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose(True)
     End Sub
-    Private Sub FORMCLOSING(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FORM_CLOSING(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim COUNT As Integer
         COUNT = 0
         If tbITEMS.Text = String.Empty Then

@@ -54,6 +54,9 @@ Friend NotInheritable Class AppState
     Friend Shared IsReady As Boolean = False
     Friend Shared IsDirty As Boolean = False
     Friend Shared IsClosing As Boolean = False
+    Friend Const sTXT_INTERNATIONAL_TASK_STATUS_REGISTER As String = "REGISTER"
+    Friend Const sTXT_INTERNATIONAL_TASK_STATUS_PROCESS As String = "PROCESS"
+    Friend Const sTXT_INTERNATIONAL_TASK_STATUS_CLOSE As String = "CLOSE"
 
     Private Sub New()
     End Sub
@@ -744,6 +747,12 @@ Partial Class ColorWheel
     Private Sub DrawMarker(ByVal pt As Point)
         ' A 7x7 pixel outline centred on pt.
         gfx.DrawRectangle(Pens.Black, pt.X - 3, pt.Y - 3, 6, 6)
+    End Sub
+
+    Private Sub DrawBrightnessMarker(ByVal pt As Point)
+        ' A line across the slider at the brightness, with its 7 pixel outline at pt.
+        gfx.DrawLine(Pens.Black, sliderRect.Left, pt.Y, sliderRect.Right, pt.Y)
+        DrawMarker(pt)
     End Sub
 
     Public Event ColorChanged As ColorChangedHandler

@@ -136,7 +136,7 @@ Partial Class ResourceEditForm
         '
         'CostBox
         '
-        Me.CostBox.SetAllowSpace(False)
+        Me.CostBox.AllowSpace = False
         Me.CostBox.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.CostBox.Font = New System.Drawing.Font(StringTable.GetString152(), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CostBox.Location = New System.Drawing.Point(83, 124)

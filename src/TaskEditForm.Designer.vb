@@ -333,7 +333,7 @@ Partial Class TaskEditForm
         '
         'DurationBox
         '
-        Me.DurationBox.SetAllowSpace(False)
+        Me.DurationBox.AllowSpace = False
         Me.DurationBox.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DurationBox.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DurationBox.Location = New System.Drawing.Point(325, 163)

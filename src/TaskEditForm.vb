@@ -25,15 +25,15 @@ Friend Class TaskEditForm
         Next
         ResourceComboBox.SelectedIndex = 0
         'SHOW PROGRESS
-        ProgressInput.SetSelectedValue(0)
+        ProgressInput.SelectedValue = 0
         'SHOW PRIORITY
-        PriorityInput.SetState(0)
+        PriorityInput.State = 0
         'CLEAR DURATION
         DurationBox.Text = StringTable.GetString458()
         'SHOW DEFAULT COLOR
         ColorPanel.BackColor = AppState.HighlightColor
         'SHOW DEFAULT MALESTONE
-        MilestoneToggle.SetLeftSelected(False)
+        MilestoneToggle.LeftSelected = False
     End Sub
     Private Sub getNewTASK()
         'NEW TASK
@@ -75,7 +75,7 @@ Friend Class TaskEditForm
             objTASK.TaskColor = Color.Black
         End Try
         'GET MILESTONE
-        If MilestoneToggle.GetLeftSelected() = True Then
+        If MilestoneToggle.LeftSelected = True Then
             objTASK.IsMilestone = True
         Else
             objTASK.IsMilestone = False
@@ -83,12 +83,12 @@ Friend Class TaskEditForm
         'GET PROGRESS
         Try
             ' CByte throws for values outside 0 to 255, and the catch stores 0 instead.
-            objTASK.Progress = CByte(ProgressInput.GetSelectedValue())
+            objTASK.Progress = CByte(ProgressInput.SelectedValue)
         Catch ex As Exception
             objTASK.Progress = 0
         End Try
         Try
-            objTASK.Priority = PriorityInput.GetState()
+            objTASK.Priority = PriorityInput.State
         Catch ex As Exception
             objTASK.Priority = 0
         End Try
@@ -111,13 +111,13 @@ Friend Class TaskEditForm
         ' TextChanged recompute set off by the duration line above.
         EndDatePicker.Value = CDate(objTASK.EndDate)
         'SHOW PROGRESS
-        ProgressInput.SetSelectedValue(objTASK.Progress)
+        ProgressInput.SelectedValue = objTASK.Progress
         'SHOW MILESTONE
-        MilestoneToggle.SetLeftSelected(objTASK.IsMilestone)
+        MilestoneToggle.LeftSelected = objTASK.IsMilestone
         'SHOW COLOR
         ColorPanel.BackColor = objTASK.TaskColor
         'SHOW PRIORITY
-        PriorityInput.SetState(objTASK.Priority)
+        PriorityInput.State = objTASK.Priority
         'SHOW NOTE
         NoteTextBox.Text = objTASK.Note
         'RESOURSE
@@ -217,7 +217,7 @@ Friend Class TaskEditForm
             AppState.Project.Tasks.Item(iCOUNTER).Order = iORDER
         End If
         'SAVE LAST COLOR
-        If MilestoneToggle.GetLeftSelected() <> True Then
+        If MilestoneToggle.LeftSelected <> True Then
             AppState.HighlightColor = ColorPanel.BackColor
         End If
         Me.Close()
@@ -233,7 +233,7 @@ Friend Class TaskEditForm
         EndDatePicker.Value = AppHelpers.AddDaysSafe(StartDatePicker.Value, iDUR)
     End Sub
     Private Sub CheckedChangedMILESTONE(sender As Object, e As System.EventArgs)
-        If MilestoneToggle.GetLeftSelected() = True Then
+        If MilestoneToggle.LeftSelected = True Then
             DurationBox.Text = StringTable.GetString458()
             'GRAY OUT DURATION
             DurationBox.Enabled = False
@@ -272,7 +272,7 @@ Friend Class TaskEditForm
         End If
     End Sub
     Private Sub tbMILESTONE_ValueChanged(sender As Object, e As ToggleButtonPanel.ToggleEventArgs) Handles MilestoneToggle.Toggled
-        If MilestoneToggle.GetLeftSelected() = True Then
+        If MilestoneToggle.LeftSelected = True Then
             ' A milestone gets the fixed duration text, and the box is locked so it cannot be
             ' edited.
             DurationBox.Text = StringTable.GetString458()
