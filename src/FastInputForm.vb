@@ -75,6 +75,9 @@ Class FastInputForm
         PROCESS_TASK()
         Me.Close()
     End Sub
+    Private Sub BTCLOSE_CLICK(sender As Object, e As EventArgs) Handles btCLOSE.Click
+        Me.Close()
+    End Sub
     Private Sub FORMLOAD(sender As Object, e As EventArgs) Handles Me.Load
         Me.Icon = AppIcons.MainIcon
         Me.Text = AppHelpers.BuildLabel() & StringTable.GetString336()

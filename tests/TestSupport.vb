@@ -55,6 +55,42 @@ Friend Module TestSupport
         Next
     End Sub
 
+    ''' <summary>Answers the next modal window: a message box or print preview with the result, a file dialog with the file.</summary>
+    Friend Sub AnswerNext(result As DialogResult, Optional fileName As String = Nothing)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "DialogForm" Then
+                                       t.Stop()
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                       Return
+                                   ElseIf f.Modal Then
+                                       t.Stop()
+                                       f.DialogResult = result
+                                       Return
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Raises a control's Click (or another On... event method) as a person's click does.</summary>
+    Friend Sub Raise(target As Object, Optional method As String = "OnClick", Optional args As EventArgs = Nothing)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(target, {If(args, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>A saved project file with one resource and two tasks.</summary>
+    Friend Function SavedProject(name As String) As String
+        Dim p As New clsProject(name)
+        p.Resources.Add(New clsResource With {.Name = "Team"})
+        p.Tasks.Add(New clsTask With {.Subject = "Build", .Order = 0, .Resource = "Team"})
+        p.Tasks.Add(New clsTask With {.Subject = "Test", .Order = 1, .Resource = "Team"})
+        Dim file As String = TempFile(AppInfo.FileExtension)
+        AppHelpers.SaveProject(file, p)
+        Return file
+    End Function
+
     Friend Function TempFile(ext As String) As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ext)
     End Function
