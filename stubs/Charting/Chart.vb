@@ -42,6 +42,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private ReadOnly tips As New ToolTip
         Private placing As PolylineAnnotation
         Private dragging As Boolean
+        Private laidOut As Double = Double.NaN
 
         Public ReadOnly Property ChartAreas As New NamedCollection(Of ChartArea)
         Public ReadOnly Property Series As New NamedCollection(Of Series)
@@ -115,9 +116,22 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 #Region "Hit test and images"
         ''' <summary>The data point drawn last under the pixel, else the plotting area or nothing.</summary>
         Public Function HitTest(x As Integer, y As Integer) As HitTestResult
-            Using bmp As New Bitmap(Math.Max(1, Width), Math.Max(1, Height)), g As Graphics = Graphics.FromImage(bmp)
-                Render(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
-            End Using
+            ' The drawing is laid out again only when the size or the data changed since.
+            Dim layout As Double = Width * 7919.0 + Height
+            For Each a As ChartArea In ChartAreas
+                layout = layout * 1.000001 + If(Double.IsNaN(a.AxisY.Minimum), 0, a.AxisY.Minimum) + If(Double.IsNaN(a.AxisY.Maximum), 0, a.AxisY.Maximum) + If(a.AxisX.IsReversed, 1, 0)
+            Next
+            For Each s As Series In Series
+                For Each p As DataPoint In s.Points
+                    layout = layout * 1.000001 + p.YValues.Sum() + p.MarkerStyle + 1
+                Next
+            Next
+            If layout <> laidOut Then
+                Using bmp As New Bitmap(Math.Max(1, Width), Math.Max(1, Height)), g As Graphics = Graphics.FromImage(bmp)
+                    Render(g, New Rectangle(0, 0, bmp.Width, bmp.Height))
+                End Using
+                laidOut = layout
+            End If
             Dim result As New HitTestResult
             For i As Integer = hits.Count - 1 To 0 Step -1
                 If hits(i).Item1.IsVisible(x, y) Then
