@@ -25,9 +25,7 @@ Public Class DataFormTests
         ' An empty subject gets a generated one; a milestone keeps its fixed duration.
         main.tsbADD_TASK.PerformClick()
         edit = TestSupport.OpenForm(Of TaskEditForm)()
-        TestSupport.Raise(edit.MilestoneToggle.Controls.OfType(Of Label)().First(), "OnClick")
-        TestSupport.Raise(edit.MilestoneToggle.Controls.OfType(Of Label)().Last(), "OnClick")
-        If Not edit.MilestoneToggle.LeftSelected Then TestSupport.Raise(edit.MilestoneToggle.Controls.OfType(Of Label)().First(), "OnClick")
+        TestSupport.Raise(edit.MilestoneToggle.Controls.OfType(Of Label)().Last())
         Assert.True(edit.MilestoneToggle.LeftSelected)
         Assert.False(edit.DurationBox.Enabled)
         edit.OkButton.PerformClick()
@@ -80,6 +78,9 @@ Public Class DataFormTests
         list.DownButton.PerformClick()
         Assert.Equal({"A", "C", "B"}, AppState.Project.Tasks.Select(Function(t) t.Subject))
         Assert.Equal("C", list.ListGrid.Rows(1).Cells(App.StringTable.GetString297()).Value)
+        ' Print previews the grid's pages (the preview is closed again).
+        TestSupport.AnswerNext(DialogResult.Cancel)
+        list.PrintButton.PerformClick()
         TestSupport.CloseForms()
     End Sub
 
@@ -170,6 +171,8 @@ Public Class DataFormTests
             board.btZOOM_IN.PerformClick()
         Next
         Assert.Equal(300, grid.Rows(0).Height)
+        TestSupport.AnswerNext(DialogResult.Cancel)
+        board.btPRINT.PerformClick()
 
         TestSupport.Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(2, 0))
         Assert.Equal("Half", TestSupport.OpenForm(Of TaskEditForm)().SubjectTextBox.Text)

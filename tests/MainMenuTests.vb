@@ -1,4 +1,4 @@
-''' <summary>The main window's menus and toolbar (J2, J10-J16, J24, J25, J32-J35, J38-J40).</summary>
+''' <summary>The main window's menus and toolbar (J2, J7, J10-J16, J24, J25, J32-J35, J37-J40).</summary>
 Public Class MainMenuTests
     <Fact>
     Public Sub J2_ProjectFileAsArgumentIsLoaded()
@@ -161,6 +161,21 @@ Public Class MainMenuTests
         Assert.Empty(AppState.Project.Tasks)
         Assert.Empty(AppState.Project.Resources)
         Assert.NotEqual("Changed", AppState.Project.Name)
+        TestSupport.CloseForms()
+    End Sub
+
+    <Fact>
+    Public Sub J7_J37_WebLinksHandTheAddressToTheShell()
+        Dim main As MainForm = TestSupport.OpenMainForm()
+        ' Mono cannot open a web address here, so each hand-over ends in Process.Start's error.
+        For Each item As ToolStripItem In {main.tsmiHELP_WEBSITE, main.mnuWEBSITE, main.RequestMenu, main.BugMenu, main.CheckVersionMenu,
+                                           main.HelpContentsMenu, main.NewsletterMenu, main.mnuHELP_FOLLOWTWITTER, main.tsbLOGO}
+            Assert.Contains("Process.Start", Assert.ThrowsAny(Of Exception)(Sub() item.PerformClick()).StackTrace)
+        Next
+        Dim home As New StartupForm
+        home.Show()
+        Dim tile As Exception = Assert.ThrowsAny(Of Exception)(Sub() TestSupport.Raise(home.WwwPanel))
+        Assert.Contains("Process.Start", tile.InnerException.StackTrace)
         TestSupport.CloseForms()
     End Sub
 
