@@ -232,7 +232,7 @@ Friend Class TaskEditForm
         ' A duration that does not parse counts as 1 day.
         EndDatePicker.Value = AppHelpers.AddDaysSafe(StartDatePicker.Value, iDUR)
     End Sub
-    Private Sub CheckedChangedMILESTONE(sender As Object, e As System.EventArgs) Handles MilestoneToggle.Toggled
+    Private Sub CheckedChangedMILESTONE(sender As Object, e As System.EventArgs)
         If MilestoneToggle.LeftSelected = True Then
             DurationBox.Text = StringTable.GetString458()
             'GRAY OUT DURATION
