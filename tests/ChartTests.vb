@@ -82,6 +82,7 @@ Public Class ChartTests
         Assert.Empty(chart.Annotations)
         Assert.False(form.EraseButton.Enabled)
 
+        form.CopyButton.PerformClick()
         Dim file As String = TestSupport.TempFile(".png")
         TestSupport.AnswerNext(DialogResult.OK, file)
         form.SaveImageButton.PerformClick()

@@ -43,6 +43,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private placing As PolylineAnnotation
         Private dragging As Boolean
         Private laidOut As Double = Double.NaN
+        Private shownTip As String = String.Empty
 
         Public ReadOnly Property ChartAreas As New NamedCollection(Of ChartArea)
         Public ReadOnly Property Series As New NamedCollection(Of Series)
@@ -103,8 +104,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             Dim point As DataPoint = TryCast(hit.Object, DataPoint)
             Dim args As New ToolTipEventArgs(e.X, e.Y, If(point Is Nothing, String.Empty, point.ToolTip), hit)
             RaiseEvent GetToolTipText(Me, args)
-            If tips.GetToolTip(Me) <> args.Text Then tips.SetToolTip(Me, args.Text)
+            If args.Text <> shownTip Then
+                shownTip = args.Text
+                If shownTip = String.Empty Then tips.Hide(Me) Else tips.Show(shownTip, Me, e.X + 12, e.Y + 12)
+            End If
             MyBase.OnMouseMove(e)
+            Invalidate()
+        End Sub
+
+        ' Clicks change how points look (the selection), so the chart is drawn again.
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            Invalidate()
         End Sub
 
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
