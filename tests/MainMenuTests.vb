@@ -78,6 +78,13 @@ Public Class MainMenuTests
         info.tbNAME.Text = "Renamed"
         info.tbOWNER.Text = "Bob"
         info.DescriptionTextBox.Text = "About it"
+        Dim png As String = TestSupport.TempFile(".png")
+        Using big As New Bitmap(200, 400)
+            big.Save(png, Imaging.ImageFormat.Png)
+        End Using
+        TestSupport.AnswerNext(DialogResult.OK, png)
+        TestSupport.Raise(info.LogoPictureBox)
+        Assert.Equal(New Size(75, 150), info.LogoPictureBox.Image.Size)
         info.OkButton.PerformClick()
         Assert.Equal({"Renamed", "Bob", "About it"}, {AppState.Project.Name, AppState.Project.Owner, AppState.Project.Description})
 
@@ -109,6 +116,9 @@ Public Class MainMenuTests
         main.tsbSEARCH.PerformClick()
         Dim list As TaskListForm = TestSupport.OpenForm(Of TaskListForm)()
         Assert.Equal(2, list.ListGrid.Rows.Count)
+        ' Clicking a result opens that task.
+        TestSupport.Raise(list.ListGrid, "OnCellClick", New DataGridViewCellEventArgs(2, 1))
+        Assert.Equal("Print REPORT", TestSupport.OpenForm(Of TaskEditForm)().SubjectTextBox.Text)
         TestSupport.CloseForms()
     End Sub
 
