@@ -58,12 +58,21 @@ Friend Module TestSupport
     ''' <summary>Answers the next modal window: a message box or print preview with the result, a file dialog with the file.</summary>
     Friend Sub AnswerNext(result As DialogResult, Optional fileName As String = Nothing)
         Dim t As New Timer With {.Interval = 100}
+        Dim inPreview As Boolean = False
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                               Dim preview As Boolean = Application.OpenForms.OfType(Of PrintPreviewDialog).Any()
+                               If inPreview AndAlso Not preview Then t.Stop()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                                    If f.GetType().Name = "DialogForm" Then
                                        t.Stop()
                                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
                                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                       Return
+                                   ElseIf f.Modal AndAlso preview Then
+                                       ' A preview is answered until it closes: where no printer is installed, Mono's
+                                       ' preview says so in a message box at each repaint.
+                                       inPreview = True
+                                       f.DialogResult = If(TypeOf f Is PrintPreviewDialog, result, DialogResult.OK)
                                        Return
                                    ElseIf f.Modal Then
                                        t.Stop()
