@@ -61,7 +61,10 @@ Friend Module TestSupport
         Dim inPreview As Boolean = False
         AddHandler t.Tick, Sub()
                                Dim preview As Boolean = Application.OpenForms.OfType(Of PrintPreviewDialog).Any()
-                               If inPreview AndAlso Not preview Then t.Stop()
+                               If inPreview AndAlso Not preview Then
+                                   t.Stop()
+                                   Return
+                               End If
                                For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                                    If f.GetType().Name = "DialogForm" Then
                                        t.Stop()
