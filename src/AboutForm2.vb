@@ -22,7 +22,6 @@ Friend Class AboutForm2
         Me.StartPosition = FormStartPosition.CenterScreen
         Me.SizeGripStyle = SizeGripStyle.Hide
         Me.BackColor = Color.Gainsboro
-        Me.ShowInTaskbar = False
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         Me.HelpButton = False
         Me.MaximizeBox = False
