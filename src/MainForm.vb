@@ -292,6 +292,7 @@ Friend Partial Class MainForm
         If AppState.Config.ShowHome = True Then
             Dim cw As New StartupForm
             cw.ShowDialog()
+            If AppState.IsClosing Then BeginInvoke(New MethodInvoker(AddressOf Application.Exit)) : Return
         End If
 
 

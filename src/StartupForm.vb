@@ -401,9 +401,10 @@ Partial Class StartupForm
     ''' <remarks></remarks>
     Private Sub YOUREXIT()
         ' IsClosing is set before Application.Exit, so it is already true while the open forms
-        ' close.
+        ' close. Opened by MainForm's load, the window only closes, and the load ends the program
+        ' after it has ended: an exit inside it would dispose MainForm before it shows.
         AppState.IsClosing = True
-        Application.Exit()
+        If Modal Then Close() Else Application.Exit()
     End Sub
     ''' <summary>
     ''' 設定下次是否顯示本視窗
