@@ -251,7 +251,7 @@ Namespace Global.App
             Return "[80]"
         End Function
         Friend Shared Function GetString81() As String
-            Return "[81]"
+            Return String.Empty
         End Function
         Friend Shared Function GetString82() As String
             Return "[82]"
