@@ -97,12 +97,6 @@ Friend Class DashboardForm
         RemoveHandler AppState.Project.PropertyChanged, AddressOf aNP_OBJECT_PROPERTY_CHANGED
         Me.Dispose(True)
     End Sub
-    'STAMPA
-    Private Sub PrintButton_Click(sender As Object, e As EventArgs) Handles PrintButton.Click
-        Dim biDOC As New ReportViewerForm
-        biDOC.ReportBrowser.DocumentText = aNP_BUILD_REPORT()
-        biDOC.Show()
-    End Sub
     'CLOSE FORM
     Private Sub btCLOSE_Click(sender As Object, e As EventArgs) Handles CloseButton.Click
         Me.Close()
