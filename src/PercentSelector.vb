@@ -254,9 +254,9 @@ Class PercentSelector
 
     ' This function allows the control to resize its
     ' labels appropriately.
-    Protected Overrides Sub OnResize(ByVal eventargs As EventArgs)
+    Protected Overrides Sub OnLayout(ByVal eventargs As LayoutEventArgs)
 
-        MyBase.OnResize(eventargs)
+        MyBase.OnLayout(eventargs)
         ' Width / 5 rounds to nearest on assignment. A width of 203 gives 41, so the labels span
         ' 205 pixels; 202 gives 40, leaving 2 pixels uncovered. Each Left chains off the previous
         ' label's Right, so the labels must be placed in this order.

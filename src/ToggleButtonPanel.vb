@@ -126,9 +126,9 @@ Class ToggleButtonPanel
     End Sub
 
     ' Adjust the width of the button.
-    Protected Overrides Sub OnResize(ByVal eventargs As EventArgs)
+    Protected Overrides Sub OnLayout(ByVal eventargs As LayoutEventArgs)
 
-        MyBase.OnResize(eventargs)
+        MyBase.OnLayout(eventargs)
         Me.LeftLabel.Height = Me.Height
         ' Integer division drops the remainder, so an odd width such as 201 gives two labels of
         ' 100 and leaves the rightmost pixel uncovered.

@@ -211,9 +211,9 @@ Class TrafficLightPanel
 
     ' This function allows the control to resize its
     ' labels appropriately.
-    Protected Overrides Sub OnResize(ByVal eventargs As EventArgs)
+    Protected Overrides Sub OnLayout(ByVal eventargs As LayoutEventArgs)
 
-        MyBase.OnResize(eventargs)
+        MyBase.OnLayout(eventargs)
         ' Width / 3 rounds to nearest, while the constructor's \ truncates. For a width of 101 the
         ' constructor gives 33 and this gives 34, three labels spanning 102 pixels. Each Left
         ' chains off the previous Right, so order matters.

@@ -16,9 +16,11 @@ Public Class DataFormTests
         edit.StartDatePicker.Value = New Date(2024, 5, 10)
         edit.DurationBox.Text = "3"
         Assert.Equal(New Date(2024, 5, 12), edit.EndDatePicker.Value.Date)
+        ' The progress label at the panel's right edge, as the scaled form shows it, is 100 %.
+        TestSupport.Raise(edit.ProgressInput.GetChildAtPoint(New Point(edit.ProgressInput.Width - 2, edit.ProgressInput.Height \ 2)))
         edit.OkButton.PerformClick()
         Dim added As clsTask = AppState.Project.Tasks.Last()
-        Assert.Equal({"Second", "3"}, {added.Subject, added.DurationDays.ToString()})
+        Assert.Equal({"Second", "3", "100"}, {added.Subject, added.DurationDays.ToString(), added.Progress.ToString()})
         Assert.Equal(5, added.Order)
         Assert.Equal(New Date(2024, 5, 12), CDate(added.EndDate))
 
