@@ -137,6 +137,8 @@ Public Class ChartTests
         TestSupport.Raise(home.SamplePanel)
         Assert.Equal(2, AppState.Project.Resources.Count)
         Assert.Equal(9, AppState.Project.Tasks.Count)
+        ' Tasks without a resource fall under the placeholder resource, listed last.
+        Assert.Equal({4, 2, 3}, AppHelpers.GetResourcesWithTotals().Select(Function(r) r.TotalTasks))
         Assert.NotNull(TestSupport.OpenForm(Of ResourceChartForm)())
         Assert.NotNull(TestSupport.OpenForm(Of BoardForm)())
         Assert.NotNull(TestSupport.OpenForm(Of DashboardForm)())
