@@ -23,7 +23,7 @@ Class PercentSelector
         MyBase.New()
 
         Dim buttonwidth As Integer = 0
-        ' Width here is the panel's default size, not its final one; OnResize recomputes all five
+        ' Width here is the panel's default size, not its final one; OnLayout recomputes all five
         ' labels once the real size is set.
         buttonwidth = Me.Width / 5 ' die breite an anzahl aufteilen
 
