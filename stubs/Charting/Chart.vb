@@ -122,6 +122,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             If dragging Then EndPlacement(placing)
             MyBase.OnMouseUp(e)
         End Sub
+
+        ' The tooltip is hidden when the pointer leaves and goes with the chart.
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            shownTip = String.Empty
+            tips.Hide(Me)
+            MyBase.OnMouseLeave(e)
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then tips.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
 #End Region
 
 #Region "Hit test and images"
