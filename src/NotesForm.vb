@@ -84,6 +84,7 @@ Partial Friend Class NotesForm
             NotesEditor.Paste()
 
         End If
+        NotesEditor.Focus()
     End Sub
 
     Private Sub tsbNOTES_FONT_Click(sender As Object, e As System.EventArgs) Handles FontButton.Click
@@ -96,6 +97,7 @@ Partial Friend Class NotesForm
             NotesEditor.SelectionColor = FontPicker.Color
 
         End If
+        NotesEditor.Focus()
 
     End Sub
 
