@@ -401,8 +401,8 @@ Partial Class StartupForm
     ''' <remarks></remarks>
     Private Sub YOUREXIT()
         ' IsClosing is set before Application.Exit, so it is already true while the open forms
-        ' close. Opened by MainForm's load, the window only closes, and the load ends the program
-        ' after it has ended: an exit inside it would dispose MainForm before it shows.
+        ' close. Shown as a dialog by MainForm's load, the window only closes and the load then
+        ' ends the program: an exit inside the load would dispose MainForm before it shows.
         AppState.IsClosing = True
         If Modal Then Close() Else Application.Exit()
     End Sub

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The program's strings by number. Each returns the neutral token [N] (shared/STRINGS.md), except
 ''' the values that the calling code needs as they are: report markup, form names, paths, formats,
-''' filters, names of types, properties and registry keys, and the web address.
+''' filters, names of types, properties and registry keys, the web address, and the empty string
+''' that the code uses for "none" (81).
 ''' </summary>
 Namespace Global.App
     Friend NotInheritable Class StringTable
