@@ -28,12 +28,12 @@ Friend Class AboutForm3
             'If the user selects OK, try to load the selected file as an image and to resize it to fit the given Picture Box width and height   
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                'User Selection        ------------------------------------------------------------------------------------------------------
-                lLogo = Image.FromFile(lOpenFileDIALOG.FileName)
-                lPictureWIDTH = lLogo.Size.Width
-                lPictureHEIGHT = lLogo.Size.Height
-
                 Try
+
+                    'User Selection        ------------------------------------------------------------------------------------------------------
+                    lLogo = Image.FromFile(lOpenFileDIALOG.FileName)
+                    lPictureWIDTH = lLogo.Size.Width
+                    lPictureHEIGHT = lLogo.Size.Height
 
                     ' Images no larger than 150 on either side are kept at their own size.
                     If lPictureWIDTH > 150 Or lPictureHEIGHT > 150 Then
@@ -57,18 +57,22 @@ Friend Class AboutForm3
                         ' Drawing one pixel past the target, clipped at the edge, covers the faded
                         ' right and bottom border bicubic sampling can leave.
                         g.DrawImage(lORIGINAL, 0, 0, lTHUMB.Width + 1, lTHUMB.Height + 1)
+                        g.Dispose()
+                        lORIGINAL.Dispose()
+                        lLogo.Dispose()
                         lLogo = lTHUMB
                     End If
 
                     pbLOGO.Image = lLogo
                 Catch ex As Exception
-                    ' Any failure while scaling leaves the box empty, so OK keeps the previous
-                    ' logo.
+                    ' Any failure while loading or scaling leaves the box empty, so OK keeps the
+                    ' previous logo.
                     Windows.Forms.MessageBox.Show(StringTable.GetString551(), StringTable.GetString552(), Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
                     pbLOGO.Image = Nothing
                 End Try
             End If
         End With
+        lOpenFileDIALOG.Dispose()
     End Sub
 
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles btOK.Click

@@ -83,9 +83,9 @@ Friend NotInheritable Class ReportWriter
 
                     Else
                         ' Value can be Nothing, and then ToString throws. The catch puts fixed
-                        ' text in the cell instead.
+                        ' text in the cell instead. The cell's own text is HTML-encoded.
                         Try
-                            strCellValue = HtmlCell.Value.ToString
+                            strCellValue = System.Net.WebUtility.HtmlEncode(HtmlCell.Value.ToString)
                         Catch ex As Exception
                             strCellValue = StringTable.GetString12()
                         End Try
@@ -172,7 +172,7 @@ Friend NotInheritable Class ReportWriter
 
         Html.AppendLine(StringTable.GetString40())
         Html.AppendLine(StringTable.GetString41())
-        Html.AppendLine(StringTable.GetString42() + strCompanyName + StringTable.GetString18())
+        Html.AppendLine(StringTable.GetString42() + System.Net.WebUtility.HtmlEncode(strCompanyName) + StringTable.GetString18())
         Html.AppendLine(StringTable.GetString43() + strCompAddr + StringTable.GetString18())
         Html.AppendLine(StringTable.GetString40())
         Html.AppendLine(StringTable.GetString44())

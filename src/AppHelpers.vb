@@ -801,7 +801,7 @@ Friend NotInheritable Class AppHelpers
         ' The outer loop runs once, so only colC(0) to colC(6) are read. An array shorter than
         ' seven throws.
         For iiY = 0 To 0
-            tempX = numY
+            tempX = numX
             For iiX = 0 To 6
                 Dim newlblC1 As New PictureBox
                 newlblC1.Parent = ctlC
@@ -902,7 +902,7 @@ Friend NotInheritable Class AppHelpers
         Dim tempTask As clsTask = Nothing
 
         tempTask = FindTaskById(tasks, taskId)
-        ShiftTaskDate(tempTask, texB, valV)
+        If tempTask IsNot Nothing Then ShiftTaskDate(tempTask, texB, valV)
     End Sub
 
     ''' <summary>
@@ -978,14 +978,14 @@ Friend NotInheritable Class AppHelpers
 
         bt = Nothing
 
-        ' Stops at the first ID that matches as text. An empty list returns Nothing.
+        ' Stops at the first ID that matches as text. No match, or an empty list, returns Nothing.
         For Each bt In tasks
             If CStr(bt.ID) = CStr(taskId) Then
-                Exit For
+                Return bt
             End If
         Next
 
-        Return bt
+        Return Nothing
 
     End Function
 
@@ -1124,7 +1124,8 @@ Friend NotInheritable Class AppHelpers
         Dim _taskA As clsTask = Nothing
 
         ' A name matching none of the four operations does nothing. Moving the first task up, or
-        ' the last task down, also does nothing.
+        ' the last task down, or a task ID that no task has, also does nothing.
+        If FindTaskById(tasks, taskId) Is Nothing Then Exit Sub
         If CStr(texB) = StringTable.GetString107() Then
             '-------------SALE IN ALTO NELL'ORDINE DEI TASKS
             _taskT = GetPreviousTask(tasks, taskId)

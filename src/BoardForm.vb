@@ -303,6 +303,7 @@ Friend Class BoardForm
             CaricagriglieTask(150)
             CaricagriglieTask(100)
         End If
+        dgvBOARD.ResumeLayout()
     End Sub
     Private Sub InserisciTesto()
     End Sub
@@ -441,6 +442,10 @@ Friend Class BoardForm
         If Me.PrnPrevDiag.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrnDoc.Print()
         End If
+    End Sub
+    Private Sub PrnDoc_BeginPrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles PrnDoc.BeginPrint
+        ' Every run, the preview's and then the printer's, starts again at row 0 with a header.
+        intCURRENTROW = 0 : bolMustStartNewPage = True
     End Sub
     Private Function GeneraReport() As String
         Dim var_objSTRING As New Text.StringBuilder
@@ -632,6 +637,7 @@ Friend Class BoardForm
             ' the last page.
             If TopMargin + yColumnHeaderHeight > e.MarginBounds.Bottom Then
                 e.HasMorePages = True : bolMustStartNewPage = True
+                strFormat.Dispose()
                 Exit Sub
             End If
         Next
@@ -640,8 +646,11 @@ Friend Class BoardForm
         '-------------------------------------------------------------------------
         e.Graphics.DrawRectangle(Pens.LightGray, e.MarginBounds)
         ' The footer sits on the bottom margin line, raised by its own measured height.
-        Dim stringSize As SizeF = e.Graphics.MeasureString(StringTable.GetString329(), New Font(StringTable.GetString152(), 10, FontStyle.Regular))
-        e.Graphics.DrawString(StringTable.GetString329(), New Font(StringTable.GetString152(), 10, FontStyle.Regular), Brushes.Black, e.MarginBounds.X, e.MarginBounds.Bottom - stringSize.Height)
+        Dim footerFont As New Font(StringTable.GetString152(), 10, FontStyle.Regular)
+        Dim stringSize As SizeF = e.Graphics.MeasureString(StringTable.GetString329(), footerFont)
+        e.Graphics.DrawString(StringTable.GetString329(), footerFont, Brushes.Black, e.MarginBounds.X, e.MarginBounds.Bottom - stringSize.Height)
+        footerFont.Dispose()
+        strFormat.Dispose()
     End Sub
     Private Sub MaterialGrid_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Resizing rebuilds the board so column widths follow the new client width. This runs on

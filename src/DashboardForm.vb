@@ -148,10 +148,8 @@ Friend Class DashboardForm
             _total_costs = _total_costs + ofr.TotalCost
         Next
 
-        ' Dividing a Double by an Integer gives a Double, so a zero duration raises no error but
-        ' gives Infinity, or NaN when the total cost is also 0. For example, 1200 over 8 days
-        ' gives 150.
-        _daily_costs = _total_costs / _days
+        ' A zero duration gives a daily cost of 0. For example, 1200 over 8 days gives 150.
+        _daily_costs = If(_days = 0, 0, _total_costs / _days)
 
     End Sub
 

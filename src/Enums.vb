@@ -39,10 +39,10 @@ Friend NotInheritable Class Enums
         Months
         Quarters
         ''' <summary>
-        ''' Years would be 5 by position anyway; the explicit value keeps it fixed if a member
+        ''' Years would be 6 by position anyway; the explicit value keeps it fixed if a member
         ''' is added above.
         ''' </summary>
-        Years = 5
+        Years = 6
     End Enum
 #End Region
 End Class

@@ -24,12 +24,12 @@ Class FastInputForm
         COUNTER_ADD = 1
 
         For Each ACTUALCODE In tbITEMS.Lines
-            ' One pass halves runs of spaces, e.g. four become two, so a spaces-only line still
-            ' becomes a task.
+            ' One pass halves runs of spaces, e.g. four become two. A line of only spaces or tabs
+            ' adds no task.
             ACTUALCODE = Regex.Replace(ACTUALCODE, "  ", " ", RegexOptions.Compiled)
 
 
-            If ACTUALCODE = String.Empty Then Continue For
+            If ACTUALCODE.Trim = String.Empty Then Continue For
 
             TASK = New clsTask
 

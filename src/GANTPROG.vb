@@ -172,7 +172,7 @@ Friend NotInheritable Class Program
 
         RemoveHandler Application.ThreadException, AddressOf OnThreadException
         RemoveHandler AppDomain.CurrentDomain.UnhandledException, AddressOf OnUnhandledException
-        RemoveHandler Application.Idle, AddressOf CollectGarbage
+        RemoveHandler Application.Idle, AddressOf OnIdle
         RemoveHandler Application.ApplicationExit, AddressOf OnExit
 
         AppState.PendingFiles.Clear()
@@ -315,7 +315,7 @@ Class HslColorConverter
             blue = (HueToRgb(m1, m2, h - HLSMAX / 3) * RGBMAX + HLSMAX / 2) / HLSMAX
         End If
 
-        Return Color.FromArgb(l, red, green, blue)
+        Return Color.FromArgb(red, green, blue)
     End Function
 
     Sub New(clr As Color)

@@ -293,7 +293,7 @@ Partial Friend Class GanttChartForm
             loDP.BackHatchStyle = DataVisualization.Charting.ChartHatchStyle.None
             loDP.BorderWidth = 1
         Next
-        If loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem Then
+        If (loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem) AndAlso loHTR.PointIndex >= 0 Then
             Me.Cursor = Cursors.Hand
             loDP = Me.chGANTT.Series(0).Points.Item(loHTR.PointIndex)
             loDP.BackSecondaryColor = Color.White
@@ -325,7 +325,7 @@ Partial Friend Class GanttChartForm
             ' keeps a red border.
             loDP.BorderColor = Color.Transparent
         Next
-        If loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem Then
+        If (loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.DataPoint Or loHTR.ChartElementType = DataVisualization.Charting.ChartElementType.LegendItem) AndAlso loHTR.PointIndex >= 0 Then
             Me.Cursor = Cursors.Hand
             loDP = Me.chGANTT.Series(0).Points.Item(loHTR.PointIndex)
             loDP.BackSecondaryColor = Color.White
@@ -656,9 +656,12 @@ Partial Friend Class GanttChartForm
                 loRECT.Width = CInt(loIMAGE.Width / loIMAGE.Height * loRECT.Height)
             End If
             e.Graphics.DrawImage(loIMAGE, loRECT)
-            loTEXT_SIZE = e.Graphics.MeasureString(StringTable.GetString211(), New Font(StringTable.GetString152(), 10.0F, FontStyle.Regular))
+            loIMAGE.Dispose()
+            Dim loFONT As New Font(StringTable.GetString152(), 10.0F, FontStyle.Regular)
+            loTEXT_SIZE = e.Graphics.MeasureString(StringTable.GetString211(), loFONT)
             ' The footer text sits at the bottom-left corner of the margin box.
-            e.Graphics.DrawString(StringTable.GetString211(), New Font(StringTable.GetString152(), 10.0F, FontStyle.Regular), Brushes.Black, e.MarginBounds.X, e.MarginBounds.Bottom - loTEXT_SIZE.Height)
+            e.Graphics.DrawString(StringTable.GetString211(), loFONT, Brushes.Black, e.MarginBounds.X, e.MarginBounds.Bottom - loTEXT_SIZE.Height)
+            loFONT.Dispose()
             e.HasMorePages = False
         End If
     End Sub

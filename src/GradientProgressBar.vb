@@ -33,8 +33,8 @@ Class GradientProgressBar
         If ProgressBarRenderer.IsSupported Then ProgressBarRenderer.DrawHorizontalBar(e.Graphics, ClipRect)
 
         ' Scale the ProgressBar width to percentage.
-        ScaleValue = CInt(Math.Truncate(ClipRect.Width * (Me.Value / _
-            Me.Maximum))) - 4
+        ScaleValue = CInt(Math.Truncate(ClipRect.Width * ((Me.Value - Me.Minimum) / _
+            (Me.Maximum - Me.Minimum)))) - 4
 
         ' Set the ProgressDisplay size and location.
         ClipRect.Width = ScaleValue
@@ -52,6 +52,7 @@ Class GradientProgressBar
             ' Draw over the progress bar section of the background.
             e.Graphics.FillRectangle(ProgBrush, 2, 2, ClipRect.Width, _
                 ClipRect.Height)
+            ProgBrush.Dispose()
         End If
     End Sub
 End Class

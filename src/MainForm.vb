@@ -272,8 +272,8 @@ Friend Partial Class MainForm
 
         End If
 
-        'Hides the monitor button
-        tsbMONITOR.Visible = False
+        'Shows the monitor button only with two or more monitors
+        tsbMONITOR.Visible = monitorCount > 1
 
 
         ' This is the starting state for the logging toggle. ShowLogsMenu is disabled to match.
@@ -326,7 +326,7 @@ Friend Partial Class MainForm
         'Preparazione della procedura di lettura del file
         Me.OFD.Title = StringTable.GetString517()
         Me.OFD.Filter = StringTable.GetString518()
-        Me.SFD.FilterIndex = 1
+        Me.OFD.FilterIndex = 1
 
         'Visualizzazione della finestra di caricamento file
         If Me.OFD.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then

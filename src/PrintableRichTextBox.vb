@@ -180,7 +180,7 @@ Class PrintableRichTextBox
         ' Free the block of memory allocated to the structure.
         Marshal.FreeCoTaskMem(lpar)
 
-        If res = 0 Then
+        If res <> 0 Then
             Return True
         End If
         Return False
@@ -208,7 +208,7 @@ Class PrintableRichTextBox
         ' Free the block of memory allocated to the structure.
         Marshal.FreeCoTaskMem(lpar)
 
-        If res = 0 Then
+        If res <> 0 Then
             Return True
         End If
         Return False
@@ -258,7 +258,7 @@ Class PrintableRichTextBox
 
         Marshal.FreeCoTaskMem(lpar)
 
-        If res = 0 Then
+        If res <> 0 Then
             Return True
         End If
         Return False

@@ -96,13 +96,14 @@ Class ProjectInfoForm
 
             If .ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
-                img = System.Drawing.Image.FromFile(.FileName)
-                imgSX = img.Size.Width
-                imgSY = img.Size.Height
-
-
-                ' A failure while scaling or showing reports an error and leaves the box empty.
+                ' A failure while loading, scaling or showing reports an error and leaves the box
+                ' empty.
                 Try
+
+                    img = System.Drawing.Image.FromFile(.FileName)
+                    imgSX = img.Size.Width
+                    imgSY = img.Size.Height
+
                     'IMG のサイズを調整
                     If imgSX > 150 Or imgSY > 150 Then
 
@@ -124,6 +125,9 @@ Class ProjectInfoForm
                         ' One pixel past each edge is drawn so the right and bottom border of the
                         ' scaled bitmap is filled.
                         g.DrawImage(imgSrc, 0, 0, imgDst.Width + 1, imgDst.Height + 1)
+                        g.Dispose()
+                        imgSrc.Dispose()
+                        img.Dispose()
                         img = imgDst
 
                     End If
@@ -140,5 +144,6 @@ Class ProjectInfoForm
             End If
 
         End With
+        dlg.Dispose()
     End Sub
 End Class

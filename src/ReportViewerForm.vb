@@ -16,18 +16,17 @@ Class ReportViewerForm
     Private Sub HtmlButton_Click(sender As System.Object, e As System.EventArgs) Handles HtmlButton.Click
         Dim sNFILE As String = String.Empty
 
-        SaveFileDialog.ShowDialog
+        ' A cancelled dialog writes nothing, even when FileName still holds an earlier choice.
+        If SaveFileDialog.ShowDialog <> DialogResult.OK Then Exit Sub
         sNFILE = SaveFileDialog.FileName
 
-        ' FileName stays empty when the dialog is cancelled before any file was chosen, so nothing
-        ' is written.
         If sNFILE <> String.Empty Then
             ' This constructor overwrites an existing file and writes UTF-8.
-            Dim SW As New System.IO.StreamWriter(sNFILE)
+            Using SW As New System.IO.StreamWriter(sNFILE)
 
-            ' DocumentText is the HTML currently loaded in the browser.
-            SW.Write(ReportBrowser.DocumentText)
-            SW.Close()
+                ' DocumentText is the HTML currently loaded in the browser.
+                SW.Write(ReportBrowser.DocumentText)
+            End Using
         End If
 
     End Sub

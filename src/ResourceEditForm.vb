@@ -18,7 +18,8 @@ Friend Class ResourceEditForm
     Private Sub SetResource()
         oRESOURCE = New clsResource
         oRESOURCE.ResourceColor = ColorPanel.BackColor
-        oRESOURCE.UnitCost = CDec(CostBox.Text)
+        ' A cost that is not a number, or none, is taken as 0.
+        Decimal.TryParse(CostBox.Text, oRESOURCE.UnitCost)
         oRESOURCE.Name = ResourceNameBox.Text
         oRESOURCE.Note = NoteBox.Text
     End Sub
@@ -46,7 +47,11 @@ Friend Class ResourceEditForm
                 End If
             Next
             ' Edit mode is only set when the ID was found at load, so iIdx points at that entry
-            ' and it is replaced in place.
+            ' and it is replaced in place. Tasks refer to resources by name, so they follow a
+            ' rename.
+            For Each oTSK As clsTask In AppState.Project.Tasks
+                If oTSK.Resource = AppState.Project.Resources(iIdx).Name Then oTSK.Resource = oRESOURCE.Name
+            Next
             AppState.Project.Resources(iIdx) = oRESOURCE
         End If
         ' SetDefault reads this colour, so the next new resource starts with the colour last

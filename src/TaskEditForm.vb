@@ -49,7 +49,6 @@ Friend Class TaskEditForm
         End Try
         'SET DEFAULT DATA
         objTASK.Resource = ResourceComboBox.Text
-        EndDatePicker.Value = AppHelpers.AddDaysSafe(StartDatePicker.Value, CInt(DurationBox.Text))
         'ORDER
         objTASK.Order = iMAXID
         'GET SUBJECT
@@ -66,6 +65,7 @@ Friend Class TaskEditForm
         Catch ex As Exception
             objTASK.DurationDays = 1
         End Try
+        EndDatePicker.Value = AppHelpers.AddDaysSafe(StartDatePicker.Value, objTASK.DurationDays)
         'END DATE
         objTASK.EndDate = EndDatePicker.Value.ToShortDateString
         'GET NEW COLOR
@@ -126,10 +126,9 @@ Friend Class TaskEditForm
         For Each sR As clsResource In AppState.Project.Resources
             ResourceComboBox.Items.Add(sR.Name)
         Next
-        ' Items were rebuilt after the Text was set, so the resource is selected again here.
-        ' FindString is a prefix match and returns -1 when nothing matches, which leaves no item
-        ' selected.
-        ResourceComboBox.SelectedIndex = ResourceComboBox.FindString(objTASK.Resource)
+        ' Items were rebuilt after the Text was set, so the resource is selected again here, by
+        ' its whole name. A resource that is no longer listed gives the first entry.
+        ResourceComboBox.SelectedIndex = Math.Max(0, ResourceComboBox.FindStringExact(objTASK.Resource))
     End Sub
     Private Sub initFORM(sender As Object, e As System.EventArgs) Handles Me.Load
         'WINDOW'S ICON

@@ -656,6 +656,15 @@ Partial Class TaskListForm
     End Sub
 
 
+    Private Sub lmPRINT_BEGINPRINT(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) _
+                        Handles PrintDocument.BeginPrint
+
+        ' Every run, the preview's and then the printer's, starts again at row 0 with headers.
+        NumberofRowPrinted = 0
+        FirstPage = True
+
+    End Sub
+
     Private Sub lmPRINT_PRINTPAGE(ByVal sender As Object, ByVal e As _
                          System.Drawing.Printing.PrintPageEventArgs) _
                         Handles PrintDocument.PrintPage
@@ -845,14 +854,16 @@ Partial Class TaskListForm
         ' footer text are drawn only on the last page.
         e.Graphics.DrawRectangle(Pens.LightGray, e.MarginBounds)
 
-        Dim TextSize As SizeF = e.Graphics.MeasureString(StringTable.GetString211(), New Font(StringTable.GetString152(), 10, FontStyle.Regular))
+        Dim footerFont As New Font(StringTable.GetString152(), 10, FontStyle.Regular)
+        Dim TextSize As SizeF = e.Graphics.MeasureString(StringTable.GetString211(), footerFont)
 
         ' The footer sits at the bottom left inside the margins, with its top at the margin
         ' bottom minus the measured text height.
         e.Graphics.DrawString(StringTable.GetString211(), _
-                                     New Font(StringTable.GetString152(), 10, FontStyle.Regular), Brushes.Black, _
+                                     footerFont, Brushes.Black, _
                                      e.MarginBounds.X, _
                                      e.MarginBounds.Bottom - TextSize.Height)
+        footerFont.Dispose()
 
 
     End Sub

@@ -31,7 +31,7 @@ Class TrafficLightPanel
         Me.GreenLabel.Text = StringTable.GetString138()
 
         Me.GreenLabel.ForeColor = Color.Black
-        Me.GreenLabel.BackColor = Color.Lime
+        Me.GreenLabel.BackColor = Color.LightGray
 
         ' Set the progress bar button dimensions.
         Me.GreenLabel.Height = Me.Height
@@ -53,7 +53,7 @@ Class TrafficLightPanel
         Me.GoldLabel.Text = StringTable.GetString139()
 
         Me.GoldLabel.ForeColor = Color.Black
-        Me.GoldLabel.BackColor = Color.LightGray
+        Me.GoldLabel.BackColor = Color.Gold
 
         Me.GoldLabel.Left = Me.GreenLabel.Width
 
@@ -78,7 +78,7 @@ Class TrafficLightPanel
         Me.RedLabel.ForeColor = Color.Black
         Me.RedLabel.BackColor = Color.LightGray
 
-        Me.RedLabel.Left = Me.GoldLabel.Width
+        Me.RedLabel.Left = Me.GoldLabel.Right
 
 
         ' Set the progress bar button dimensions.

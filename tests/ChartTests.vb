@@ -130,6 +130,23 @@ Public Class ChartTests
     End Sub
 
     <Fact>
+    Public Sub J30_ReportViewerSavesTheHtmlOnlyToAChosenFile()
+        TestSupport.OpenMainForm()
+        AppHelpers.OpenOrActivateForm(App.StringTable.GetString66(), True, True, App.StringTable.GetString81())
+        Dim viewer As ReportViewerForm = TestSupport.OpenForm(Of ReportViewerForm)()
+        Dim file As String = TestSupport.TempFile(".html")
+        TestSupport.AnswerNext(DialogResult.OK, file)
+        viewer.HtmlButton.PerformClick()
+        Assert.True(IO.File.Exists(file))
+        ' A cancelled dialog writes nothing, not even to the file chosen before.
+        IO.File.Delete(file)
+        TestSupport.AnswerNext(DialogResult.Cancel)
+        viewer.HtmlButton.PerformClick()
+        Assert.False(IO.File.Exists(file))
+        TestSupport.CloseForms()
+    End Sub
+
+    <Fact>
     Public Sub J6_SampleTileAddsSampleDataAndOpensTheViews()
         TestSupport.OpenMainForm()
         Dim home As New StartupForm

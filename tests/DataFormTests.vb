@@ -35,6 +35,13 @@ Public Class DataFormTests
         Assert.True(added.IsMilestone)
         Assert.NotEqual(String.Empty, added.Subject)
         Assert.Equal(6, added.Order)
+
+        ' An empty duration counts as one day.
+        main.tsbADD_TASK.PerformClick()
+        edit = TestSupport.OpenForm(Of TaskEditForm)()
+        edit.DurationBox.Text = ""
+        edit.OkButton.PerformClick()
+        Assert.Equal(1, AppState.Project.Tasks.Last().DurationDays)
         TestSupport.CloseForms()
     End Sub
 
@@ -43,6 +50,7 @@ Public Class DataFormTests
         Dim main As MainForm = TestSupport.OpenMainForm()
         AppState.Project.Tasks.Add(Task("Alpha", 0))
         AppState.Project.Tasks.Add(Task("Beta", 7))
+        AppState.Project.Resources.AddRange({New clsResource With {.Name = "Teamwork"}, New clsResource With {.Name = "Team"}})
         main.tsbLIST_TASKS.PerformClick()
         Dim list As TaskListForm = TestSupport.OpenForm(Of TaskListForm)()
         Assert.Equal(2, list.ListGrid.Rows.Count)
@@ -54,6 +62,7 @@ Public Class DataFormTests
         edit.OkButton.PerformClick()
         Assert.Equal("Beta 2", AppState.Project.Tasks(1).Subject)
         Assert.Equal(7, AppState.Project.Tasks(1).Order)
+        Assert.Equal("Team", AppState.Project.Tasks(1).Resource)
         Assert.Equal("Beta 2", list.ListGrid.Rows(1).Cells(App.StringTable.GetString297()).Value)
 
         AppHelpers.OpenOrActivateForm(App.StringTable.GetString62(), True, True, AppState.Project.Tasks(0).ID)
@@ -80,9 +89,16 @@ Public Class DataFormTests
         list.DownButton.PerformClick()
         Assert.Equal({"A", "C", "B"}, AppState.Project.Tasks.Select(Function(t) t.Subject))
         Assert.Equal("C", list.ListGrid.Rows(1).Cells(App.StringTable.GetString297()).Value)
-        ' Print previews the grid's pages (the preview is closed again).
-        TestSupport.AnswerNext(DialogResult.Cancel)
+        ' Print previews the grid's pages; OK on the preview prints the same pages.
+        For i As Integer = 1 To 60
+            AppState.Project.Tasks.Add(Task("T" & i, 2 + i))
+        Next
+        AppState.Project.Update(App.StringTable.GetString335())
+        Dim pages As List(Of Integer) = TestSupport.CountPages(list.PrintDocument)
+        TestSupport.AnswerNext(DialogResult.OK)
         list.PrintButton.PerformClick()
+        Assert.True(pages.First() > 1)
+        Assert.Equal(pages.First(), pages.Last())
         TestSupport.CloseForms()
     End Sub
 
@@ -133,9 +149,12 @@ Public Class DataFormTests
         TestSupport.Raise(list.ListGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
         edit = TestSupport.OpenForm(Of ResourceEditForm)()
         Assert.Equal("Team", edit.ResourceNameBox.Text)
+        edit.ResourceNameBox.Text = "Crew"
         edit.CostBox.Text = "90"
         edit.OkButton.PerformClick()
         Assert.Equal(90D, AppState.Project.Resources.Single().UnitCost)
+        ' The tasks follow the new name.
+        Assert.All(AppState.Project.Tasks, Sub(t) Assert.Equal("Crew", t.Resource))
 
         AppHelpers.OpenOrActivateForm(App.StringTable.GetString60(), True, True, AppState.Project.Resources(0).ID)
         edit = TestSupport.OpenForm(Of ResourceEditForm)()
@@ -143,6 +162,13 @@ Public Class DataFormTests
         edit.DeleteButton.PerformClick()
         Assert.Empty(AppState.Project.Resources)
         Assert.All(AppState.Project.Tasks, Sub(t) Assert.Equal(App.StringTable.GetString75(), t.Resource))
+
+        ' An empty cost is taken as 0.
+        main.tsbADD_RESOURCE.PerformClick()
+        edit = TestSupport.OpenForm(Of ResourceEditForm)()
+        edit.CostBox.Text = ""
+        edit.OkButton.PerformClick()
+        Assert.Equal(0D, AppState.Project.Resources.Single().UnitCost)
         TestSupport.CloseForms()
     End Sub
 
@@ -173,8 +199,16 @@ Public Class DataFormTests
             board.btZOOM_IN.PerformClick()
         Next
         Assert.Equal(300, grid.Rows(0).Height)
-        TestSupport.AnswerNext(DialogResult.Cancel)
+        ' OK on the preview prints the same pages.
+        For i As Integer = 1 To 10
+            AppState.Project.Tasks.Add(Task("T" & i, 3 + i))
+        Next
+        AppState.Project.Update(App.StringTable.GetString335())
+        Dim pages As List(Of Integer) = TestSupport.CountPages(board.PrnDoc)
+        TestSupport.AnswerNext(DialogResult.OK)
         board.btPRINT.PerformClick()
+        Assert.True(pages.First() > 1)
+        Assert.Equal(pages.First(), pages.Last())
 
         TestSupport.Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(2, 0))
         Assert.Equal("Half", TestSupport.OpenForm(Of TaskEditForm)().SubjectTextBox.Text)

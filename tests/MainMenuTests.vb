@@ -85,6 +85,12 @@ Public Class MainMenuTests
         TestSupport.AnswerNext(DialogResult.OK, png)
         TestSupport.Raise(info.LogoPictureBox)
         Assert.Equal(New Size(75, 150), info.LogoPictureBox.Image.Size)
+        ' A file that is not an image shows the error and leaves the box empty.
+        Dim notImage As String = TestSupport.TempFile(".png")
+        IO.File.WriteAllText(notImage, "text")
+        TestSupport.AnswerNext(DialogResult.OK, notImage, DialogResult.OK)
+        TestSupport.Raise(info.LogoPictureBox)
+        Assert.Null(info.LogoPictureBox.Image)
         info.OkButton.PerformClick()
         Assert.Equal({"Renamed", "Bob", "About it"}, {AppState.Project.Name, AppState.Project.Owner, AppState.Project.Description})
 
@@ -155,6 +161,15 @@ Public Class MainMenuTests
         AppHelpers.LoadConfig(TestSupport.ConfigFile, saved)
         Assert.Equal(New Size(150, 100), AppState.Config.Logo.Size)
         Assert.Equal(New Size(150, 100), saved.Logo.Size)
+
+        ' A file that is not an image shows the error and leaves the box empty.
+        main.mnuTOOLS_CONFIG.PerformClick()
+        prefs = TestSupport.OpenForm(Of AboutForm3)()
+        Dim notImage As String = TestSupport.TempFile(".png")
+        IO.File.WriteAllText(notImage, "text")
+        TestSupport.AnswerNext(DialogResult.OK, notImage, DialogResult.OK)
+        TestSupport.Raise(prefs.pbLOGO)
+        Assert.Null(prefs.pbLOGO.Image)
         TestSupport.CloseForms()
     End Sub
 

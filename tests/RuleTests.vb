@@ -21,6 +21,9 @@ Public Class RuleTests
         Assert.Equal({5, 9, 2}, tasks.Select(Function(t) t.Order))
         AppHelpers.MoveTask(tasks, c.ID, App.StringTable.GetString107())
         Assert.Equal({5, 9, 2}, tasks.Select(Function(t) t.Order))
+        ' An ID that no task has moves nothing.
+        AppHelpers.MoveTask(tasks, "missing", App.StringTable.GetString108())
+        Assert.Equal({5, 9, 2}, tasks.Select(Function(t) t.Order))
     End Sub
 
     <Fact>

@@ -55,10 +55,14 @@ Friend Module TestSupport
         Next
     End Sub
 
-    ''' <summary>Answers the next modal window: a message box or print preview with the result, a file dialog with the file.</summary>
-    Friend Sub AnswerNext(result As DialogResult, Optional fileName As String = Nothing)
+    ''' <summary>
+    ''' Answers the next modal window: a message box or print preview with the result, a file dialog
+    ''' with the file (Cancel without one), and then the window that follows it with thenResult.
+    ''' </summary>
+    Friend Sub AnswerNext(result As DialogResult, Optional fileName As String = Nothing, Optional thenResult As DialogResult = DialogResult.None)
         Dim t As New Timer With {.Interval = 100}
         Dim inPreview As Boolean = False
+        Dim fileTicks As Integer = 0
         AddHandler t.Tick, Sub()
                                Dim preview As Boolean = Application.OpenForms.OfType(Of PrintPreviewDialog).Any()
                                If inPreview AndAlso Not preview Then
@@ -66,10 +70,18 @@ Friend Module TestSupport
                                    Return
                                End If
                                For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
-                                   If f.GetType().Name = "DialogForm" Then
+                                   If f.GetType().Name = "DialogForm" AndAlso f.Visible Then
+                                       ' Mono fills the file list after the dialog shows, and an answer before that can hang it.
+                                       fileTicks += 1
+                                       If fileTicks < 10 Then Return
                                        t.Stop()
-                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                       If fileName Is Nothing Then
+                                           f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
+                                       Else
+                                           f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                                           f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                       End If
+                                       If thenResult <> DialogResult.None Then AnswerNext(thenResult)
                                        Return
                                    ElseIf f.Modal AndAlso preview Then
                                        ' A preview is answered until it closes: where no printer is installed, Mono's
@@ -86,6 +98,14 @@ Friend Module TestSupport
                            End Sub
         t.Start()
     End Sub
+
+    ''' <summary>The pages of each run of the document, in order: a print preview's run, then the printer's.</summary>
+    Friend Function CountPages(document As Printing.PrintDocument) As List(Of Integer)
+        Dim pages As New List(Of Integer)
+        AddHandler document.BeginPrint, Sub() pages.Add(0)
+        AddHandler document.PrintPage, Sub() pages(pages.Count - 1) += 1
+        Return pages
+    End Function
 
     ''' <summary>Raises a control's Click (or another On... event method) as a person's click does.</summary>
     Friend Sub Raise(target As Object, Optional method As String = "OnClick", Optional args As EventArgs = Nothing)

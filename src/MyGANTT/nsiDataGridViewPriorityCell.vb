@@ -31,17 +31,19 @@ Public Class nsiDataGridViewPriorityCell
 
         If nPrior = -1 Then
             ' The 2-pixel inset keeps the grid lines visible.
-            g.FillRectangle(New SolidBrush(Color.Lime), cellBounds.X + 2, cellBounds.Y + 2, cellBounds.Width - 4, cellBounds.Height - 4)
+            g.FillRectangle(Brushes.Lime, cellBounds.X + 2, cellBounds.Y + 2, cellBounds.Width - 4, cellBounds.Height - 4)
             g.DrawString(StringTable.GetString138(), cellStyle.Font, cellText, cellBounds, stringFormat)
         ElseIf nPrior = 0 Then
-            g.FillRectangle(New SolidBrush(Color.Gold), cellBounds.X + 2, cellBounds.Y + 2, cellBounds.Width - 4, cellBounds.Height - 4)
+            g.FillRectangle(Brushes.Gold, cellBounds.X + 2, cellBounds.Y + 2, cellBounds.Width - 4, cellBounds.Height - 4)
             g.DrawString(StringTable.GetString139(), cellStyle.Font, cellText, cellBounds, stringFormat)
         ElseIf nPrior = 1 Then
-            g.FillRectangle(New SolidBrush(Color.Red), cellBounds.X + 2, cellBounds.Y + 2, cellBounds.Width - 4, cellBounds.Height - 4)
+            g.FillRectangle(Brushes.Red, cellBounds.X + 2, cellBounds.Y + 2, cellBounds.Width - 4, cellBounds.Height - 4)
             g.DrawString(StringTable.GetString140(), cellStyle.Font, cellText, cellBounds, stringFormat)
         End If
         stringFormat.Dispose()
         stringFormat = Nothing
+        cellBrush.Dispose()
+        cellText.Dispose()
     End Sub
 
 End Class
