@@ -5,6 +5,21 @@ Public Class DataFormTests
                                  .StartDate = "2024-03-04", .EndDate = "2024-03-06", .DurationDays = 3}
     End Function
 
+    ''' <summary>With tasks added for several pages, OK on the print preview prints the preview's pages again.</summary>
+    Private Shared Sub AssertPrintRepeatsPreview(tasks As Integer, document As Printing.PrintDocument, print As Button)
+        For i As Integer = 1 To tasks
+            AppState.Project.Tasks.Add(Task("T" & i, 100 + i))
+        Next
+        AppState.Project.Update(App.StringTable.GetString335())
+        Dim pages As New List(Of Integer)
+        AddHandler document.BeginPrint, Sub() pages.Add(0)
+        AddHandler document.PrintPage, Sub() pages(pages.Count - 1) += 1
+        TestSupport.AnswerNext(DialogResult.OK)
+        print.PerformClick()
+        Assert.True(pages.First() > 1)
+        Assert.Equal(pages.First(), pages.Last())
+    End Sub
+
     <Fact>
     Public Sub J17_AddTaskAppendsWithTheNextOrder()
         Dim main As MainForm = TestSupport.OpenMainForm()
@@ -90,15 +105,7 @@ Public Class DataFormTests
         Assert.Equal({"A", "C", "B"}, AppState.Project.Tasks.Select(Function(t) t.Subject))
         Assert.Equal("C", list.ListGrid.Rows(1).Cells(App.StringTable.GetString297()).Value)
         ' Print previews the grid's pages; OK on the preview prints the same pages.
-        For i As Integer = 1 To 60
-            AppState.Project.Tasks.Add(Task("T" & i, 2 + i))
-        Next
-        AppState.Project.Update(App.StringTable.GetString335())
-        Dim pages As List(Of Integer) = TestSupport.CountPages(list.PrintDocument)
-        TestSupport.AnswerNext(DialogResult.OK)
-        list.PrintButton.PerformClick()
-        Assert.True(pages.First() > 1)
-        Assert.Equal(pages.First(), pages.Last())
+        AssertPrintRepeatsPreview(60, list.PrintDocument, list.PrintButton)
         TestSupport.CloseForms()
     End Sub
 
@@ -199,16 +206,7 @@ Public Class DataFormTests
             board.btZOOM_IN.PerformClick()
         Next
         Assert.Equal(300, grid.Rows(0).Height)
-        ' OK on the preview prints the same pages.
-        For i As Integer = 1 To 10
-            AppState.Project.Tasks.Add(Task("T" & i, 3 + i))
-        Next
-        AppState.Project.Update(App.StringTable.GetString335())
-        Dim pages As List(Of Integer) = TestSupport.CountPages(board.PrnDoc)
-        TestSupport.AnswerNext(DialogResult.OK)
-        board.btPRINT.PerformClick()
-        Assert.True(pages.First() > 1)
-        Assert.Equal(pages.First(), pages.Last())
+        AssertPrintRepeatsPreview(10, board.PrnDoc, board.btPRINT)
 
         TestSupport.Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(2, 0))
         Assert.Equal("Half", TestSupport.OpenForm(Of TaskEditForm)().SubjectTextBox.Text)

@@ -99,14 +99,6 @@ Friend Module TestSupport
         t.Start()
     End Sub
 
-    ''' <summary>The pages of each run of the document, in order: a print preview's run, then the printer's.</summary>
-    Friend Function CountPages(document As Printing.PrintDocument) As List(Of Integer)
-        Dim pages As New List(Of Integer)
-        AddHandler document.BeginPrint, Sub() pages.Add(0)
-        AddHandler document.PrintPage, Sub() pages(pages.Count - 1) += 1
-        Return pages
-    End Function
-
     ''' <summary>Raises a control's Click (or another On... event method) as a person's click does.</summary>
     Friend Sub Raise(target As Object, Optional method As String = "OnClick", Optional args As EventArgs = Nothing)
         target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(target, {If(args, EventArgs.Empty)})
