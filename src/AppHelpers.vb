@@ -38,7 +38,7 @@ Friend NotInheritable Class AppHelpers
                 Case StringTable.GetString53()
                     frm = New AboutForm
                 Case StringTable.GetString54()
-                    frm = New AboutForm3
+                    frm = New LogoForm
                 Case StringTable.GetString55()
                     frm = New ProjectInfoForm
                 Case StringTable.GetString56()
@@ -67,9 +67,9 @@ Friend NotInheritable Class AppHelpers
                     frm = New WideToolForm
                 Case StringTable.GetString66()
                     frm = New ReportViewerForm
-                ' Any name not listed opens a TitleForm.
+                ' Any name not listed opens an ErrorForm.
                 Case Else
-                    frm = New TitleForm
+                    frm = New ErrorForm
             End Select
 
             If isMDI = True Then frm.MdiParent = AppState.MainForm

@@ -15,7 +15,7 @@ Friend NotInheritable Class AppState
     Friend Shared MessageQueue As New Queue(Of String)
     Friend Shared MaxRetries As Integer = 5
     Friend Shared CurrentFile As String = String.Empty
-    Friend Shared SplashForm As AboutForm2
+    Friend Shared SplashForm As SplashForm
     Friend Shared MainForm As MainForm
     Friend Shared BasePath As String = String.Empty
     Friend Shared DataPath As String = String.Empty
@@ -139,7 +139,7 @@ Friend NotInheritable Class Program
         Thread.CurrentThread.CurrentUICulture = Globalization.CultureInfo.CreateSpecificCulture(StringTable.GetString131())
 
         'SPLASH
-        AppState.SplashForm = New AboutForm2 With {
+        AppState.SplashForm = New SplashForm With {
             .StartPosition = Windows.Forms.FormStartPosition.CenterScreen
         }
         ' The splash is shown modelessly. DoEvents lets it paint before the MainForm

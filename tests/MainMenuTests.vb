@@ -7,7 +7,7 @@ Public Class MainMenuTests
         AppState.Config.ShowHome = False
         AppHelpers.SaveConfig(TestSupport.ConfigFile, AppState.Config)
         TestSupport.SetCommandLine(file)
-        AppState.SplashForm = New AboutForm2
+        AppState.SplashForm = New SplashForm
         AppState.MainForm = New MainForm
         AppState.MainForm.Show()
         Assert.Equal("FromArgs", AppState.Project.Name)
@@ -132,7 +132,7 @@ Public Class MainMenuTests
     Public Sub J25_J38_J39_OtherWindowsOpen()
         Dim main As MainForm = TestSupport.OpenMainForm()
         main.DataGroupsMenu.PerformClick()
-        Assert.NotNull(TestSupport.OpenForm(Of TitleForm)())
+        Assert.NotNull(TestSupport.OpenForm(Of ErrorForm)())
         TestSupport.CloseForms()
 
         main = TestSupport.OpenMainForm()
@@ -152,7 +152,7 @@ Public Class MainMenuTests
             big.Save(png, Imaging.ImageFormat.Png)
         End Using
         main.mnuTOOLS_CONFIG.PerformClick()
-        Dim prefs As AboutForm3 = TestSupport.OpenForm(Of AboutForm3)()
+        Dim prefs As LogoForm = TestSupport.OpenForm(Of LogoForm)()
         TestSupport.AnswerNext(DialogResult.OK, png)
         TestSupport.Raise(prefs.pbLOGO)
         Assert.Equal(New Size(150, 100), prefs.pbLOGO.Image.Size)
@@ -164,7 +164,7 @@ Public Class MainMenuTests
 
         ' A file that is not an image shows the error and leaves the box empty.
         main.mnuTOOLS_CONFIG.PerformClick()
-        prefs = TestSupport.OpenForm(Of AboutForm3)()
+        prefs = TestSupport.OpenForm(Of LogoForm)()
         Dim notImage As String = TestSupport.TempFile(".png")
         IO.File.WriteAllText(notImage, "text")
         TestSupport.AnswerNext(DialogResult.OK, notImage, DialogResult.OK)

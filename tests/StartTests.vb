@@ -6,7 +6,7 @@ Public Class StartTests
         File.WriteAllLines(AppState.TemplatePath & App.StringTable.GetString90(), {"/tmp/a.mygantt", "/tmp/b.mygantt"})
         AppState.Config = New clsConfig With {.ShowHome = False}
         TestSupport.SetCommandLine()
-        AppState.SplashForm = New AboutForm2
+        AppState.SplashForm = New SplashForm
         Dim main As New MainForm
         AppState.MainForm = main
         main.Show()
@@ -18,7 +18,7 @@ Public Class StartTests
         ' The next start reads the file back over the defaults.
         AppState.Config = New clsConfig
         Assert.True(AppState.Config.ShowHome)
-        AppState.SplashForm = New AboutForm2
+        AppState.SplashForm = New SplashForm
         main = New MainForm
         main.Show()
         Assert.False(AppState.Config.ShowHome)

@@ -40,7 +40,7 @@ Friend Module TestSupport
         AppState.Project.Reset()
         AppState.CurrentFile = String.Empty
         SetCommandLine()
-        AppState.SplashForm = New AboutForm2
+        AppState.SplashForm = New SplashForm
         AppState.MainForm = New MainForm
         AppState.MainForm.Show()
         Application.DoEvents()

@@ -3,7 +3,7 @@
 '''</summary>
 <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0")> _
-Friend Class ErrorMessages
+Friend Class ErrorFormResources
 
     Private Shared resourceMan As Global.System.Resources.ResourceManager
 
@@ -19,7 +19,7 @@ Friend Class ErrorMessages
     Friend Shared ReadOnly Property Resources() As Global.System.Resources.ResourceManager
         Get
             If Object.ReferenceEquals(resourceMan, Nothing) Then
-                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("MyGANTT.frmERROR", GetType(ErrorMessages).Assembly)
+                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("MyGANTT.frmERROR", GetType(ErrorFormResources).Assembly)
                 resourceMan = temp
             End If
             Return resourceMan

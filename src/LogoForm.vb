@@ -1,4 +1,4 @@
-Friend Class AboutForm3
+Friend Class LogoForm
 
 #Region "BUTTON EVENTS"
 

@@ -1,4 +1,4 @@
-Friend Class TitleForm
+Friend Class ErrorForm
     Private Sub frmERROR_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Icon = AppIcons.AppIcon
         Me.Text = AppHelpers.BuildLabel() & StringTable.GetString483()

@@ -1,14 +1,15 @@
 ''' <summary>
-''' About box; its texts and look are set on load, overriding parts of the designer layout.
+''' Splash window shown while the main window loads; its texts and look are set on load, overriding
+''' parts of the designer layout.
 ''' </summary>
-Friend Class AboutForm2
+Friend Class SplashForm
 
-    Private Sub AboutForm2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub SplashForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing disposes the form, so each showing needs a new instance.
         Call Me.Dispose(True)
     End Sub
 
-    Private Sub AboutForm2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SplashForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = AppIcons.appicon
         Me.Text = AppHelpers.BuildLabel() + StringTable.GetString527()
         Me.BackColor = AppState.GridBackColor
