@@ -52,14 +52,14 @@ Friend Class BoardForm
         '-------------------------------------------------------------------------
         Me.DoubleBuffered = True
         ' The first load uses the summary view, because bolFULLVIEW starts False.
-        AggiorntaDati(bolFULLVIEW)
+        AggiornaDati(bolFULLVIEW)
     End Sub
     ''' <summary>
     ''' Evento che si innesca quando si cambia il progetto attivo
     ''' </summary>
     Private Sub Progetto_PropertyChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' Any property change on the project rebuilds the whole board.
-        AggiorntaDati(bolFULLVIEW)
+        AggiornaDati(bolFULLVIEW)
     End Sub
 #Region "BOARD GRID"
     ''' <summary>
@@ -227,7 +227,7 @@ Friend Class BoardForm
     ''' <summary>
     ''' Aggiorna sia l'interfaccia grafica che i dati di riferimento
     ''' </summary>
-    Private Sub AggiorntaDati(ByVal bolFULL_VIEW As Boolean)
+    Private Sub AggiornaDati(ByVal bolFULL_VIEW As Boolean)
         ' Styles are reapplied on every refresh, so new header and cell fonts are created each
         ' time.
         ImpostaGriglia(dgvBOARD)
@@ -461,7 +461,7 @@ Friend Class BoardForm
     ''' <param name="e">Argomanti dell'evento.</param>
     Private Sub btFULL_Click(sender As Object, e As EventArgs) Handles btFULL.Click
         ' The flag flips first so the rebuild uses the new view.
-        bolFULLVIEW = Not bolFULLVIEW : AggiorntaDati(bolFULLVIEW)
+        bolFULLVIEW = Not bolFULLVIEW : AggiornaDati(bolFULLVIEW)
     End Sub
     ''' <summary>
     ''' Routine che gestisce l'evento aumento zoom della griglia
@@ -470,7 +470,7 @@ Friend Class BoardForm
         ' From the starting 200, steps of 10 reach the 300 cap exactly.
         intRowHeight += 10
         If intRowHeight > 300 Then intRowHeight = 300
-        AggiorntaDati(bolFULLVIEW)
+        AggiornaDati(bolFULLVIEW)
     End Sub
     ''' <summary>
     ''' Routine che gestisce l'evento diminuzione zoom della griglia
@@ -479,7 +479,7 @@ Friend Class BoardForm
         ' From 200, ten steps down reach the 80 floor.
         intRowHeight -= 10
         If intRowHeight < 80 Then intRowHeight = 80
-        AggiorntaDati(bolFULLVIEW)
+        AggiornaDati(bolFULLVIEW)
     End Sub
     ''' <summary>
     ''' Routine che gestisce l'evento di doppio click su una cella della griglia
@@ -655,7 +655,7 @@ Friend Class BoardForm
     Private Sub MaterialGrid_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Resizing rebuilds the board so column widths follow the new client width. This runs on
         ' every Resize event while dragging.
-        AggiorntaDati(bolFULLVIEW) : dgvBOARD.Invalidate(True)
+        AggiornaDati(bolFULLVIEW) : dgvBOARD.Invalidate(True)
     End Sub
     Private Sub MaterialGrid_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
     End Sub

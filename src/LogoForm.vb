@@ -6,7 +6,7 @@ Friend Class LogoForm
     ''' Clicking the logo box picks an image; if either side exceeds 150 pixels it is scaled to fit
     ''' a 150 by 150 box, keeping its proportions.
     ''' </summary>
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles pbLOGO.Click
+    Private Sub pbLOGO_Click(sender As System.Object, e As System.EventArgs) Handles pbLOGO.Click
 
         Dim lOpenFileDIALOG As New OpenFileDialog
         Dim lLogo As System.Drawing.Image = Nothing
@@ -75,7 +75,7 @@ Friend Class LogoForm
         lOpenFileDIALOG.Dispose()
     End Sub
 
-    Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles btOK.Click
+    Private Sub btOK_Click(sender As System.Object, e As System.EventArgs) Handles btOK.Click
 
         Dim lMESSAGE As String = String.Empty
 

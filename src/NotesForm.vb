@@ -4,7 +4,7 @@ Partial Friend Class NotesForm
     ''' </summary>
     Dim MaxChars As Integer = 0
 
-    Private Sub bU_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub NotesForm_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Me.Icon = AppIcons.NotesIcon
         Me.Text = AppHelpers.BuildLabel() & StringTable.GetString410()
         Me.BackColor = AppState.GridBackColor
@@ -21,13 +21,13 @@ Partial Friend Class NotesForm
 
     End Sub
 
-    Private Sub bU_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub NotesForm_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         Me.Dispose(True)
 
     End Sub
 
-    Private Sub bU_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub NotesForm_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' The note is saved here in FormClosing because FormClosed disposes the form. This save
         ' must run before that dispose.
@@ -137,7 +137,7 @@ Partial Friend Class NotesForm
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As System.EventArgs) Handles PrintButton.Click
+    Private Sub PrintButton_Click(sender As Object, e As System.EventArgs) Handles PrintButton.Click
 
         ' Margins are in hundredths of an inch, so 30 gives 0.3 inch on each side.
         Dim PrnMargin As New Printing.Margins(30, 30, 30, 30)
@@ -177,7 +177,7 @@ Partial Friend Class NotesForm
     End Sub
 
 
-    Private Sub PrintDocument1_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles DocumentPrinter.BeginPrint
+    Private Sub PrnDoc_BeginPrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles DocumentPrinter.BeginPrint
 
         ' Reset at the start of each job, so the preview pass and the later Print() pass both
         ' start at character 0.
