@@ -558,13 +558,13 @@ Friend NotInheritable Class AppHelpers
     ''' swallowed. File lines become entries in order, oldest first.
     ''' </summary>
     Public Shared Sub LoadQueueFromFile()
-        AppState.MessageQueue.Clear()
+        AppState.RecentFileQueue.Clear()
         Try
             Dim line As String
             Dim reader As New StreamReader(AppState.TemplatePath & StringTable.GetString90())
             line = reader.ReadLine()
             While line IsNot Nothing
-                AppState.MessageQueue.Enqueue(line)
+                AppState.RecentFileQueue.Enqueue(line)
                 line = reader.ReadLine()
             End While
             reader.Close()
@@ -581,19 +581,19 @@ Friend NotInheritable Class AppHelpers
         LoadQueueFromFile()
 
         ' An item already present keeps its old position and is not moved to the end.
-        If Not AppState.MessageQueue.Contains(item) Then
-            AppState.MessageQueue.Enqueue(item)
+        If Not AppState.RecentFileQueue.Contains(item) Then
+            AppState.RecentFileQueue.Enqueue(item)
         End If
 
-        ' Drops the oldest entries until at most MaxRetries remain. With MaxRetries = 5 and 6
-        ' entries, the first is removed.
-        Do While AppState.MessageQueue.Count > AppState.MaxRetries
-            AppState.MessageQueue.Dequeue()
+        ' Drops the oldest entries until at most MaxRecentFiles remain. With MaxRecentFiles = 5
+        ' and 6 entries, the first is removed.
+        Do While AppState.RecentFileQueue.Count > AppState.MaxRecentFiles
+            AppState.RecentFileQueue.Dequeue()
         Loop
 
         ' The file is overwritten, not appended to.
         Dim writer As New StreamWriter(AppState.TemplatePath & StringTable.GetString90())
-        For Each queueItem In AppState.MessageQueue
+        For Each queueItem In AppState.RecentFileQueue
             writer.WriteLine(queueItem)
         Next
         writer.Flush()
@@ -780,7 +780,7 @@ Friend NotInheritable Class AppHelpers
             messS.Append(texB)
 
             '---- Aggiungo messaggio al log
-            AppState.PendingFiles.Add(messS.ToString)
+            AppState.LogMessages.Add(messS.ToString)
 
             '---- Svuoto cache temporanea log
             messS.Clear()

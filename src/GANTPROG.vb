@@ -12,8 +12,8 @@ Friend NotInheritable Class AppState
     Friend Shared Project As New clsProject
     Friend Shared Config As New clsConfig
     Friend Shared RecentFiles As New List(Of String)
-    Friend Shared MessageQueue As New Queue(Of String)
-    Friend Shared MaxRetries As Integer = 5
+    Friend Shared RecentFileQueue As New Queue(Of String)
+    Friend Shared MaxRecentFiles As Integer = 5
     Friend Shared CurrentFile As String = String.Empty
     Friend Shared SplashForm As SplashForm
     Friend Shared MainForm As MainForm
@@ -50,8 +50,8 @@ Friend NotInheritable Class AppState
     ''' Stays Nothing until Initialize creates it. Cleanup calls Clear on it, so Initialize must
     ''' have run first.
     ''' </summary>
-    Friend Shared PendingFiles As List(Of String)
-    Friend Shared IsReady As Boolean = False
+    Friend Shared LogMessages As List(Of String)
+    Friend Shared IsLogging As Boolean = False
     Friend Shared IsDirty As Boolean = False
     Friend Shared IsClosing As Boolean = False
     Friend Const sTXT_INTERNATIONAL_TASK_STATUS_REGISTER As String = "REGISTER"
@@ -95,9 +95,9 @@ Friend NotInheritable Class Program
         AppHelpers.EnsureDirectory(AppState.SchemaPath)
         AppState.Project.Reset()
         ' Cleanup relies on this list being non-null.
-        AppState.PendingFiles = New List(Of String)
-        AppState.PendingFiles.Clear()
-        AppState.IsReady = False
+        AppState.LogMessages = New List(Of String)
+        AppState.LogMessages.Clear()
+        AppState.IsLogging = False
     End Sub
 
     ''' <summary>
@@ -160,14 +160,14 @@ Friend NotInheritable Class Program
     End Function
 
     ''' <summary>
-    ''' After this, MessageQueue, PendingFiles and Project are Nothing, so no code may use them
+    ''' After this, RecentFileQueue, LogMessages and Project are Nothing, so no code may use them
     ''' once Main returns.
     ''' </summary>
     Private Shared Sub Cleanup()
         AppState.CurrentFile = String.Empty
         AppState.MainForm = Nothing
-        AppState.MessageQueue.Clear()
-        AppState.MessageQueue = Nothing
+        AppState.RecentFileQueue.Clear()
+        AppState.RecentFileQueue = Nothing
 
 
         RemoveHandler Application.ThreadException, AddressOf OnThreadException
@@ -175,8 +175,8 @@ Friend NotInheritable Class Program
         RemoveHandler Application.Idle, AddressOf OnIdle
         RemoveHandler Application.ApplicationExit, AddressOf OnExit
 
-        AppState.PendingFiles.Clear()
-        AppState.PendingFiles = Nothing
+        AppState.LogMessages.Clear()
+        AppState.LogMessages = Nothing
 
         AppState.Project.Reset()
         AppState.Project = Nothing

@@ -110,7 +110,7 @@ Friend Partial Class MainForm
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub RebuildRecentMenu()
-        ' Each entry in AppState.MessageQueue becomes one menu item, in queue order.
+        ' Each entry in AppState.RecentFileQueue becomes one menu item, in queue order.
         Dim mnuItem As ToolStripMenuItem
         Dim s As String
 
@@ -118,7 +118,7 @@ Friend Partial Class MainForm
         Me.mnuFILE_RECENTS.DropDownItems.Clear()
 
         'Populates the menu of the files used 
-        For Each s In AppState.MessageQueue
+        For Each s In AppState.RecentFileQueue
             ' The menu text is the full path, because RecentFile_Click reads the path back from
             ' the item's text.
             mnuItem = New ToolStripMenuItem(s, Nothing, AddressOf RecentFile_Click)
@@ -225,7 +225,7 @@ Friend Partial Class MainForm
         Dim s As String
 
         'Populates the Recent Files Menu
-        For Each s In AppState.MessageQueue
+        For Each s In AppState.RecentFileQueue
             mnuItem = New ToolStripMenuItem(s, Nothing, AddressOf RecentFile_Click)
             Me.mnuFILE_RECENTS.DropDownItems.Add(mnuItem)
         Next
@@ -830,11 +830,11 @@ Friend Partial Class MainForm
 
     Private Sub LogsToggleMenu_Click(sender As Object, e As EventArgs) Handles LogsToggleMenu.Click
         'Inverte il valore di abilitazione alla scrittura log
-        AppState.IsReady = Not AppState.IsReady
+        AppState.IsLogging = Not AppState.IsLogging
 
         ' ShowLogsMenu is enabled only while logging is checked, matching the unchecked and
         ' disabled state set in Load.
-        If AppState.IsReady Then
+        If AppState.IsLogging Then
             Me.LogsToggleMenu.Checked = True
             Me.ShowLogsMenu.Enabled = True
 

@@ -15,7 +15,7 @@ Partial Class StartupForm
         StartPosition = FormStartPosition.CenterScreen
 
         Application.DoEvents()
-        lnLisCnt = AppState.MessageQueue.Count
+        lnLisCnt = AppState.RecentFileQueue.Count
         ' With no entry in the recent queue the "last file" tile is greyed and disabled, since
         ' YOURLAST has nothing to open.
         If lnLisCnt = 0 Then
@@ -377,11 +377,11 @@ Partial Class StartupForm
         Dim lsFILENAME As String = String.Empty
         Dim lnLisCnt As Integer = 0
 
-        lnLisCnt = AppState.MessageQueue.Count
+        lnLisCnt = AppState.RecentFileQueue.Count
         ' The count check keeps Last() from being called on an empty queue.
         If lnLisCnt > 0 Then
             ' The last entry in the queue is taken as the most recent file.
-            lsFILENAME = AppState.MessageQueue.Last()
+            lsFILENAME = AppState.RecentFileQueue.Last()
             If lsFILENAME <> String.Empty Then
                 AppHelpers.LoadProject(lsFILENAME, AppState.Project)
                 AppState.CurrentFile = lsFILENAME

@@ -13,7 +13,7 @@ Public Class MainMenuTests
         Assert.Equal("FromArgs", AppState.Project.Name)
         Assert.Equal(file, AppState.MainForm.tsslCLOCK.Text)
         Assert.Contains(file, AppState.MainForm.Text)
-        Assert.Contains(file, AppState.MessageQueue)
+        Assert.Contains(file, AppState.RecentFileQueue)
         TestSupport.CloseForms()
     End Sub
 

@@ -30,7 +30,7 @@ Public Class StartScreenTests
         Assert.Equal(file, AppState.CurrentFile)
         Assert.Equal(file, AppState.MainForm.tsslCLOCK.Text)
         Assert.Contains(file, AppState.MainForm.Text)
-        Assert.Contains(file, AppState.MessageQueue)
+        Assert.Contains(file, AppState.RecentFileQueue)
         Assert.Contains(AppState.MainForm.mnuFILE_RECENTS.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = file)
         TestSupport.CloseForms()
     End Sub
