@@ -287,40 +287,40 @@ Friend NotInheritable Class AppHelpers
         '----------------- DEFINIZIONE DELLE TASK PER REPORT PRJ
 
         '----------------- 1
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.ToShortDateString), 5, Color.Red, CStr(StringTable.GetString80()), False, 0, -1, CStr(StringTable.GetString77())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.ToShortDateString, 5, Color.Red, StringTable.GetString80(), False, 0, -1, StringTable.GetString77()))
         ' Each subject number equals the nextOrder value passed as the first argument.
         nextOrder += 1
 
         '----------------- 2
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(3).ToShortDateString), 8, Color.Red, CStr(StringTable.GetString80()), False, 25, 0, CStr(StringTable.GetString77())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(3).ToShortDateString, 8, Color.Red, StringTable.GetString80(), False, 25, 0, StringTable.GetString77()))
         nextOrder += 1
 
         '----------------- 3
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(7).ToShortDateString), 6, Color.Red, CStr(StringTable.GetString80()), False, 50, 0, CStr(StringTable.GetString81())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(7).ToShortDateString, 6, Color.Red, StringTable.GetString80(), False, 50, 0, StringTable.GetString81()))
         nextOrder += 1
 
         '----------------- 4
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(5).ToShortDateString), 3, Color.Red, CStr(StringTable.GetString80()), False, 75, 1, CStr(StringTable.GetString77())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(5).ToShortDateString, 3, Color.Red, StringTable.GetString80(), False, 75, 1, StringTable.GetString77()))
         nextOrder += 1
 
         '----------------- 5
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(20).ToShortDateString), 10, Color.Blue, CStr(StringTable.GetString80()), False, 100, 1, CStr(StringTable.GetString78())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(20).ToShortDateString, 10, Color.Blue, StringTable.GetString80(), False, 100, 1, StringTable.GetString78()))
         nextOrder += 1
 
         '----------------- 6
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(8).ToShortDateString), 15, Color.Green, CStr(StringTable.GetString80()), False, 50, 0, CStr(StringTable.GetString81())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(8).ToShortDateString, 15, Color.Green, StringTable.GetString80(), False, 50, 0, StringTable.GetString81()))
         nextOrder += 1
 
         '----------------- 7
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(-10).ToShortDateString), 12, Color.Yellow, CStr(StringTable.GetString80()), False, 50, -1, CStr(StringTable.GetString81())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(-10).ToShortDateString, 12, Color.Yellow, StringTable.GetString80(), False, 50, -1, StringTable.GetString81()))
         nextOrder += 1
 
         '----------------- 8
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(12).ToShortDateString), 1, Color.Yellow, CStr(StringTable.GetString80()), True, 50, -1, CStr(StringTable.GetString77())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(12).ToShortDateString, 1, Color.Yellow, StringTable.GetString80(), True, 50, -1, StringTable.GetString77()))
         nextOrder += 1
 
         '----------------- 9
-        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, CStr(DateTime.Today.AddDays(2).ToShortDateString), 24, Color.Brown, CStr(StringTable.GetString80()), False, 25, 1, CStr(StringTable.GetString78())))
+        AppState.Project.Tasks.Add(New clsTask(nextOrder, StringTable.GetString79() + nextOrder.ToString, DateTime.Today.AddDays(2).ToShortDateString, 24, Color.Brown, StringTable.GetString80(), False, 25, 1, StringTable.GetString78()))
     End Sub
 
     ' Creazione cartella se non esistente
@@ -351,7 +351,7 @@ Friend NotInheritable Class AppHelpers
                 ' Tasks are matched to resources by name text only. A task whose resource name
                 ' matches no entry is counted nowhere, and entries with the same name get
                 ' identical totals.
-                If CStr(eTask.Resource) = CStr(cNewVisibleRes.Name) Then
+                If eTask.Resource = cNewVisibleRes.Name Then
 
                     ' A milestone always counts as one day, whatever its DurationDays. A 5-day
                     ' task plus a milestone gives 6.
@@ -378,7 +378,7 @@ Friend NotInheritable Class AppHelpers
         For Each cNewVisibleRes In dResList
             taskCount = 0
             For Each eTask In AppState.Project.Tasks
-                If CStr(eTask.Resource) = CStr(cNewVisibleRes.Name) Then taskCount += 1
+                If eTask.Resource = cNewVisibleRes.Name Then taskCount += 1
             Next
             cNewVisibleRes.TotalTasks = taskCount
         Next
@@ -514,10 +514,7 @@ Friend NotInheritable Class AppHelpers
 
         Using ms As New MemoryStream()
             img.Save(ms, format)
-            Dim base64String As String
-            Dim imageBytes As Byte() = ms.ToArray()
-            base64String = Convert.ToBase64String(imageBytes)
-            result = base64String
+            result = Convert.ToBase64String(ms.ToArray())
         End Using
 
         Return result
@@ -625,21 +622,19 @@ Friend NotInheritable Class AppHelpers
     Public Shared Function GetDayStart(ByVal sourceDate As DateTime) As DateTime
         ' The day starts at 00:00:01, not at midnight, so a value exactly at midnight falls before
         ' it.
-        Dim resultDate As DateTime = New DateTime(sourceDate.Year, sourceDate.Month, sourceDate.Day, 0, 0, 1)
-        Return resultDate
+        Return New DateTime(sourceDate.Year, sourceDate.Month, sourceDate.Day, 0, 0, 1)
     End Function
 
     Public Shared Function GetDayEnd(ByVal sourceDate As DateTime) As DateTime
         ' Milliseconds are dropped, so a time such as 23:59:59.5 is later than the value returned.
-        Dim resultDate As DateTime = New DateTime(sourceDate.Year, sourceDate.Month, sourceDate.Day, 23, 59, 59)
-        Return resultDate
+        Return New DateTime(sourceDate.Year, sourceDate.Month, sourceDate.Day, 23, 59, 59)
     End Function
 
-    Public Shared Function GetProgressLevel(ByVal texB As clsTask) As Double
+    Public Shared Function GetProgressLevel(ByVal task As clsTask) As Double
         Dim tempD As Double = 0.0
 
         ' Any value other than 0, 25, 50, 75 or 100 maps to 0. For example, 60 gives 0.
-        Select Case texB.Progress
+        Select Case task.Progress
             Case 0 : tempD = 0.0
             Case 25 : tempD = 1.0
             Case 50 : tempD = 2.0
@@ -743,29 +738,22 @@ Friend NotInheritable Class AppHelpers
     End Function
 
     ''' <summary>
-    ''' Counts the start day as day one, so the result lies texB minus one days later. For example,
-    ''' a start of the 10th with texB = 5 gives the 14th. Values of 0 or less, and values of 4000 or
+    ''' Counts the start day as day one, so the result lies days - 1 days later. For example,
+    ''' a start of the 10th with days = 5 gives the 14th. Values of 0 or less, and values of 4000 or
     ''' more, return the date unchanged.
     ''' </summary>
-    Public Shared Function AddDaysSafe(ByVal sourceDate As DateTime, ByVal texB As Integer) As DateTime
+    Public Shared Function AddDaysSafe(ByVal sourceDate As DateTime, ByVal days As Integer) As DateTime
         Dim resultDate As DateTime
-        Dim tN As Integer = 0
         resultDate = sourceDate
 
-        Try
-            tN = texB
-        Catch ex As Exception
-            tN = 0
-        End Try
-
         'EVITA DI RAGGIUNGERE DATE DI TROPPO PER CRASHARE LA DLL DI GANTT
-        If tN > 0 And tN < 4000 Then resultDate = resultDate.AddDays(tN - 1)
+        If days > 0 And days < 4000 Then resultDate = resultDate.AddDays(days - 1)
 
         Return resultDate
     End Function
 
     ' traccia log
-    Friend Shared Sub AppendLog(ByVal texB As String, ByVal texF As String)
+    Friend Shared Sub AppendLog(ByVal message As String, ByVal source As String)
         Dim messS As New StringBuilder(String.Empty)
 
         ' Messages are kept only while AppState.IsDirty is set; otherwise they are dropped.
@@ -774,10 +762,10 @@ Friend NotInheritable Class AppHelpers
             '---- Messaggio Log
             messS.Append(DateTime.Now.ToLongTimeString)
             messS.Append(StringTable.GetString95())
-            messS.Append(texF)
+            messS.Append(source)
             messS.Append(StringTable.GetString96())
             messS.Append(StringTable.GetString97())
-            messS.Append(texB)
+            messS.Append(message)
 
             '---- Aggiungo messaggio al log
             AppState.LogMessages.Add(messS.ToString)
@@ -861,7 +849,7 @@ Friend NotInheritable Class AppHelpers
         Dim detail As New StringBuilder(String.Empty)
 
         For Each tempt As clsTask In AppState.Project.Tasks
-            If CStr(tempt.ID) = CStr(taskId) Then
+            If tempt.ID = taskId Then
                 detail.AppendLine(tempt.Subject)
                 detail.AppendLine(StringTable.GetString99() & tempt.StartDate)
                 detail.AppendLine(StringTable.GetString100() & tempt.EndDate)
@@ -876,33 +864,33 @@ Friend NotInheritable Class AppHelpers
 
     End Function
 
-    Private Shared Sub ShiftTaskDate(ByRef _taskCurrent As clsTask, ByVal texB As String, ByVal valV As Integer)
+    Private Shared Sub ShiftTaskDate(ByRef _taskCurrent As clsTask, ByVal operation As String, ByVal days As Integer)
 
         Dim tdT As DateTime
         tdT = New DateTime
 
         ' The operation name is upper-cased before matching. An unknown name changes nothing.
-        Select Case CStr(texB.ToUpper)
+        Select Case operation.ToUpper
             Case StringTable.GetString104()
                 tdT = CDate(_taskCurrent.StartDate)
-                tdT = tdT.AddDays(valV)
+                tdT = tdT.AddDays(days)
                 ' A move that would put the start after the end is ignored without notice. Landing
                 ' on the same day as the end is allowed.
                 If tdT <= CDate(_taskCurrent.EndDate) Then _taskCurrent.StartDate = tdT.ToString(StringTable.GetString105())
             Case StringTable.GetString106()
                 tdT = CDate(_taskCurrent.EndDate)
-                tdT = tdT.AddDays(valV)
+                tdT = tdT.AddDays(days)
                 If tdT >= CDate(_taskCurrent.StartDate) Then _taskCurrent.EndDate = tdT.ToString(StringTable.GetString105())
             Case Else
         End Select
 
     End Sub
 
-    Public Shared Sub ShiftTaskDateById(ByVal tasks As List(Of clsTask), ByVal taskId As String, ByVal texB As String, ByVal valV As Integer)
+    Public Shared Sub ShiftTaskDateById(ByVal tasks As List(Of clsTask), ByVal taskId As String, ByVal operation As String, ByVal days As Integer)
         Dim tempTask As clsTask = Nothing
 
         tempTask = FindTaskById(tasks, taskId)
-        If tempTask IsNot Nothing Then ShiftTaskDate(tempTask, texB, valV)
+        If tempTask IsNot Nothing Then ShiftTaskDate(tempTask, operation, days)
     End Sub
 
     ''' <summary>
@@ -917,7 +905,7 @@ Friend NotInheritable Class AppHelpers
         isMilestone = False
         For Each bt In tasks
 
-            If CStr(bt.ID) = CStr(taskId) Then
+            If bt.ID = taskId Then
                 If bt.IsMilestone = True Then isMilestone = True Else isMilestone = False
 
                 Exit For
@@ -980,7 +968,7 @@ Friend NotInheritable Class AppHelpers
 
         ' Stops at the first ID that matches as text. No match, or an empty list, returns Nothing.
         For Each bt In tasks
-            If CStr(bt.ID) = CStr(taskId) Then
+            If bt.ID = taskId Then
                 Return bt
             End If
         Next
@@ -1076,7 +1064,7 @@ Friend NotInheritable Class AppHelpers
         Dim found As Boolean = False
 
         For Each bt As clsTask In tasks
-            If CStr(bt.ID) = CStr(taskId) Then
+            If bt.ID = taskId Then
                 found = True
                 Exit For
             Else
@@ -1093,58 +1081,58 @@ Friend NotInheritable Class AppHelpers
     ''' forward writes the end first; moving back writes the start first. A value of 0 leaves the
     ''' task untouched.
     ''' </summary>
-    Private Shared Sub ShiftTaskDays(ByRef texB As clsTask, ByVal valV As Integer)
+    Private Shared Sub ShiftTaskDays(ByRef task As clsTask, ByVal days As Integer)
         Dim tdT As DateTime
         tdT = New DateTime
 
-        If valV > 0 Then
+        If days > 0 Then
 
-            tdT = CDate(texB.EndDate)
-            tdT = tdT.AddDays(valV)
-            texB.EndDate = tdT.ToString(StringTable.GetString105())
+            tdT = CDate(task.EndDate)
+            tdT = tdT.AddDays(days)
+            task.EndDate = tdT.ToString(StringTable.GetString105())
 
-            tdT = CDate(texB.StartDate)
-            tdT = tdT.AddDays(valV)
-            texB.StartDate = tdT.ToString(StringTable.GetString105())
-        ElseIf valV < 0 Then
-            tdT = CDate(texB.StartDate)
-            tdT = tdT.AddDays(valV)
-            texB.StartDate = tdT.ToString(StringTable.GetString105())
+            tdT = CDate(task.StartDate)
+            tdT = tdT.AddDays(days)
+            task.StartDate = tdT.ToString(StringTable.GetString105())
+        ElseIf days < 0 Then
+            tdT = CDate(task.StartDate)
+            tdT = tdT.AddDays(days)
+            task.StartDate = tdT.ToString(StringTable.GetString105())
 
-            tdT = CDate(texB.EndDate)
-            tdT = tdT.AddDays(valV)
-            texB.EndDate = tdT.ToString(StringTable.GetString105())
+            tdT = CDate(task.EndDate)
+            tdT = tdT.AddDays(days)
+            task.EndDate = tdT.ToString(StringTable.GetString105())
         End If
 
     End Sub
 
     '------------------------ GESTIONE SCAMBIO TASKS SU GANTT
-    Public Shared Sub MoveTask(ByVal tasks As List(Of clsTask), ByVal taskId As String, ByVal texB As String)
+    Public Shared Sub MoveTask(ByVal tasks As List(Of clsTask), ByVal taskId As String, ByVal operation As String)
         Dim _taskT As clsTask = Nothing
         Dim _taskA As clsTask = Nothing
 
         ' A name matching none of the four operations does nothing. Moving the first task up, or
         ' the last task down, or a task ID that no task has, also does nothing.
         If FindTaskById(tasks, taskId) Is Nothing Then Exit Sub
-        If CStr(texB) = StringTable.GetString107() Then
+        If operation = StringTable.GetString107() Then
             '-------------SALE IN ALTO NELL'ORDINE DEI TASKS
             _taskT = GetPreviousTask(tasks, taskId)
             _taskA = FindTaskById(tasks, taskId)
 
             If _taskT IsNot Nothing And _taskA IsNot Nothing Then SwapTaskOrder(_taskT, _taskA)
 
-        ElseIf CStr(texB) = StringTable.GetString108() Then
+        ElseIf operation = StringTable.GetString108() Then
             '-------------SCENDE IN BASSO NELL'ORDINE DEI TASKS
             _taskT = FindTaskById(tasks, taskId)
             _taskA = GetNextTask(tasks, taskId)
 
             If _taskT IsNot Nothing And _taskA IsNot Nothing Then SwapTaskOrder(_taskT, _taskA)
 
-        ElseIf CStr(texB) = StringTable.GetString109() Then
+        ElseIf operation = StringTable.GetString109() Then
             '-------------INDIETRO CON I GIORNI
             _taskT = FindTaskById(tasks, taskId)
             ShiftTaskDays(_taskT, -1)
-        ElseIf CStr(texB) = StringTable.GetString110() Then
+        ElseIf operation = StringTable.GetString110() Then
             '-------------AVANTI CON I GIORNI
             _taskT = FindTaskById(tasks, taskId)
             ShiftTaskDays(_taskT, 1)
