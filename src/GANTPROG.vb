@@ -361,8 +361,7 @@ End Class
 Class ColorConverter
 
     Shared Function HsvComponentsToRgb(h As Integer, ByVal s As Integer, ByVal v As Integer) As RgbColor
-        Dim hsv As New HsvColor(h, s, v)
-        Return HsvToRgb(hsv)
+        Return HsvToRgb(New HsvColor(h, s, v))
     End Function
 
     Shared Function HsvToColor(ByVal hsv As HsvColor) As Color
@@ -371,8 +370,7 @@ Class ColorConverter
     End Function
 
     Shared Function HsvComponentsToColor(h As Integer, s As Integer, v As Integer) As Color
-        Dim hsv As New HsvColor(h, s, v)
-        Return HsvToColor(hsv)
+        Return HsvToColor(New HsvColor(h, s, v))
     End Function
 
     Shared Function HsvToRgb(ByVal hsv As HsvColor) As RgbColor
@@ -416,8 +414,7 @@ Class ColorConverter
             End Select
         End If
         ' Decimal-to-Integer conversion rounds. Example: 128/255 * 255 gives 128.
-        Dim sc As RgbColor = New RgbColor(red * 255, green * 255, blue * 255)
-        Return sc
+        Return New RgbColor(red * 255, green * 255, blue * 255)
     End Function
 
     Shared Function RgbToHsv(ByVal rgb As RgbColor) As HsvColor
@@ -453,8 +450,7 @@ Class ColorConverter
         If hue < 0 Then
             hue = hue + 360
         End If
-        Dim clrr As New HsvColor((hue / 360) * 255, sat * 255, v * 255)
-        Return clrr
+        Return New HsvColor((hue / 360) * 255, sat * 255, v * 255)
     End Function
 
     Public Structure RgbColor
@@ -718,21 +714,21 @@ Partial Class ColorWheel
     End Sub
 
     Private Function GetColors() As Color()
-        Dim colors(1535) As Color, i As Integer
-        For i = 0 To 1535
+        Dim colors(ColorCount - 1) As Color, i As Integer
+        For i = 0 To ColorCount - 1
             ' Integer division gives hues 0..254, each repeated about 6 times across the 1536
             ' entries.
-            colors(i) = ColorConverter.HsvComponentsToColor(((i * 255) \ 1536), 255, 255)
+            colors(i) = ColorConverter.HsvComponentsToColor(((i * 255) \ ColorCount), 255, 255)
         Next
         Return colors
     End Function
 
     Private Function GetPoints(ByVal wheelRadius As Double, ByVal wheelCenter As Point) As Point()
         Dim i As Integer
-        Dim points(1535) As Point
-        ' 1536 must match ColorCount and the length of GetColors.
-        For i = 0 To 1535
-            points(i) = GetPoint(i * 360 / 1536, wheelRadius, wheelCenter)
+        Dim points(ColorCount - 1) As Point
+        ' ColorCount sets the length here and in GetColors, so the two arrays match.
+        For i = 0 To ColorCount - 1
+            points(i) = GetPoint(i * 360 / ColorCount, wheelRadius, wheelCenter)
         Next
         Return points
     End Function
@@ -740,8 +736,7 @@ Partial Class ColorWheel
     Private Function GetPoint(ByVal degrees As Double, ByVal distance As Double, ByVal origin As Point) As Point
         Dim radians As Double = degrees / DegreesPerRadian
         ' Y is subtracted because screen Y grows downward.
-        Dim result As New Point(CInt(origin.X + (Math.Floor(distance * Math.Cos(radians)))), CInt(origin.Y - (Math.Floor(distance * Math.Sin(radians)))))
-        Return result
+        Return New Point(CInt(origin.X + (Math.Floor(distance * Math.Cos(radians)))), CInt(origin.Y - (Math.Floor(distance * Math.Sin(radians)))))
     End Function
 
     Private Sub DrawMarker(ByVal pt As Point)

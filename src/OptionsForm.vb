@@ -10,7 +10,7 @@ Friend Class OptionsForm
     End Sub
 
     Private Sub OptionsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = AppIcons.appicon
+        Me.Icon = AppIcons.AppIcon
         Me.Text = AppHelpers.BuildLabel() + StringTable.GetString544()
         Me.BackColor = AppState.GridBackColor
 

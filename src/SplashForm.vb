@@ -10,7 +10,7 @@ Friend Class SplashForm
     End Sub
 
     Private Sub SplashForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = AppIcons.appicon
+        Me.Icon = AppIcons.AppIcon
         Me.Text = AppHelpers.BuildLabel() + StringTable.GetString527()
         Me.BackColor = AppState.GridBackColor
 
@@ -30,7 +30,7 @@ Friend Class SplashForm
         Me.ControlBox = False
         Me.DoubleBuffered = True
 
-        Me.Icon = AppIcons.appicon
+        Me.Icon = AppIcons.AppIcon
         Application.DoEvents()
 
         ' StringTable texts replace the contact and version texts set in the designer.

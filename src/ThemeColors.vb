@@ -4,19 +4,19 @@ Friend NotInheritable Class ThemeColors
     Private Const MetallicName As String = "Metallic"
     Private Const NoThemeName As String = "NoTheme"
     ''' <summary>
-    ''' Order must match the ColorScheme2 values, because CurrentColor indexes this array by the
+    ''' Order must match the ColorScheme values, because CurrentColor indexes this array by the
     ''' enum's integer value.
     ''' </summary>
     Private Shared ReadOnly SchemeColors() As Color = {Color.FromArgb(127, 157, 185), Color.FromArgb(164, 185, 127), Color.FromArgb(165, 172, 178), Color.FromArgb(132, 130, 132)}
 
-    Public Enum ColorScheme2
+    Public Enum ColorScheme
         Normal = 0
         HomeStead = 1
         Metallic = 2
         NoTheme = 3
     End Enum
 
-    Public Shared ReadOnly Property CurrentScheme As ColorScheme2
+    Public Shared ReadOnly Property CurrentScheme As ColorScheme
         Get
             Return DetectScheme()
         End Get
@@ -33,20 +33,20 @@ Friend NotInheritable Class ThemeColors
     Private Sub New()
     End Sub
 
-    Private Shared Function DetectScheme() As ColorScheme2
-        Dim result As ColorScheme2 = ColorScheme2.NoTheme
+    Private Shared Function DetectScheme() As ColorScheme
+        Dim result As ColorScheme = ColorScheme.NoTheme
         ' Unless all three checks pass, or if the scheme name is unrecognized, NoTheme's gray is
         ' used.
         If VisualStyles.VisualStyleInformation.IsSupportedByOS AndAlso VisualStyles.VisualStyleInformation.IsEnabledByUser AndAlso Application.RenderWithVisualStyles Then
             Dim schemeName As String = VisualStyles.VisualStyleInformation.ColorScheme
             If schemeName = StringTable.GetString161() Then
-                result = ColorScheme2.Normal
+                result = ColorScheme.Normal
             ElseIf schemeName = StringTable.GetString162() Then
-                result = ColorScheme2.HomeStead
+                result = ColorScheme.HomeStead
             ElseIf schemeName = StringTable.GetString163() Then
-                result = ColorScheme2.Metallic
+                result = ColorScheme.Metallic
             Else
-                result = ColorScheme2.NoTheme
+                result = ColorScheme.NoTheme
             End If
         End If
         Return result
