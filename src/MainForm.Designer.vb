@@ -92,7 +92,7 @@ Partial Class MainForm
         Me.tsbLIST_TASKS = New System.Windows.Forms.ToolStripButton()
         Me.tsbLIST_RESOURCES = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.tsbGANTT2 = New System.Windows.Forms.ToolStripButton()
+        Me.tsbGANTT = New System.Windows.Forms.ToolStripButton()
         Me.tsbCHART_RESOURCES = New System.Windows.Forms.ToolStripButton()
         Me.tsbTASKS_BOARD = New System.Windows.Forms.ToolStripButton()
         Me.tsbDASHBOARD = New System.Windows.Forms.ToolStripButton()
@@ -101,7 +101,7 @@ Partial Class MainForm
         Me.tsbMONITOR = New System.Windows.Forms.ToolStripButton()
         Me.tsbCLOSE = New System.Windows.Forms.ToolStripButton()
         Me.ssMAIN = New System.Windows.Forms.StatusStrip()
-        Me.tsslCLOCK = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.FilePathLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.FileLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.MessageLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.OFD = New System.Windows.Forms.OpenFileDialog()
@@ -448,7 +448,7 @@ Partial Class MainForm
         Me.tsMAIN.Font = New System.Drawing.Font(StringTable.GetString164(), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.tsMAIN.GripMargin = New System.Windows.Forms.Padding(0)
         Me.tsMAIN.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.tsMAIN.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbPROJECT, Me.tsbNOTES, Me.tsbSAVE, Me.ToolStripSeparator6, Me.tstbSEARCH, Me.tsbSEARCH, Me.ToolStripSeparator4, Me.AddTasksRapidButton, Me.tsbADD_TASK, Me.tsbADD_RESOURCE, Me.ToolStripSeparator1, Me.tsbLIST_TASKS, Me.tsbLIST_RESOURCES, Me.ToolStripSeparator3, Me.tsbGANTT2, Me.tsbCHART_RESOURCES, Me.tsbTASKS_BOARD, Me.tsbDASHBOARD, Me.ToolStripSeparator2, Me.tsbLOGO, Me.tsbMONITOR, Me.tsbCLOSE})
+        Me.tsMAIN.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbPROJECT, Me.tsbNOTES, Me.tsbSAVE, Me.ToolStripSeparator6, Me.tstbSEARCH, Me.tsbSEARCH, Me.ToolStripSeparator4, Me.AddTasksRapidButton, Me.tsbADD_TASK, Me.tsbADD_RESOURCE, Me.ToolStripSeparator1, Me.tsbLIST_TASKS, Me.tsbLIST_RESOURCES, Me.ToolStripSeparator3, Me.tsbGANTT, Me.tsbCHART_RESOURCES, Me.tsbTASKS_BOARD, Me.tsbDASHBOARD, Me.ToolStripSeparator2, Me.tsbLOGO, Me.tsbMONITOR, Me.tsbCLOSE})
         Me.tsMAIN.Location = New System.Drawing.Point(0, 27)
         Me.tsMAIN.Name = StringTable.GetString650()
         Me.tsMAIN.Padding = New System.Windows.Forms.Padding(0, 0, 5, 0)
@@ -607,18 +607,18 @@ Partial Class MainForm
         Me.ToolStripSeparator3.Name = StringTable.GetString681()
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(5, 47)
         '
-        'tsbGANTT2
+        'tsbGANTT
         '
-        Me.tsbGANTT2.AutoSize = False
-        Me.tsbGANTT2.Font = New System.Drawing.Font(StringTable.GetString213(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tsbGANTT2.Image = CType(resources.GetObject(StringTable.GetString682()), System.Drawing.Image)
-        Me.tsbGANTT2.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.tsbGANTT2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.tsbGANTT2.Margin = New System.Windows.Forms.Padding(0)
-        Me.tsbGANTT2.Name = StringTable.GetString683()
-        Me.tsbGANTT2.Size = New System.Drawing.Size(48, 48)
-        Me.tsbGANTT2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.tsbGANTT2.ToolTipText = StringTable.GetString175()
+        Me.tsbGANTT.AutoSize = False
+        Me.tsbGANTT.Font = New System.Drawing.Font(StringTable.GetString213(), 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tsbGANTT.Image = CType(resources.GetObject(StringTable.GetString682()), System.Drawing.Image)
+        Me.tsbGANTT.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.tsbGANTT.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tsbGANTT.Margin = New System.Windows.Forms.Padding(0)
+        Me.tsbGANTT.Name = StringTable.GetString683()
+        Me.tsbGANTT.Size = New System.Drawing.Size(48, 48)
+        Me.tsbGANTT.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.tsbGANTT.ToolTipText = StringTable.GetString175()
         '
         'tsbCHART_RESOURCES
         '
@@ -710,7 +710,7 @@ Partial Class MainForm
         '
         Me.ssMAIN.BackColor = System.Drawing.Color.Gainsboro
         Me.ssMAIN.Font = New System.Drawing.Font(StringTable.GetString701(), 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ssMAIN.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsslCLOCK, Me.FileLabel, Me.MessageLabel})
+        Me.ssMAIN.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilePathLabel, Me.FileLabel, Me.MessageLabel})
         Me.ssMAIN.Location = New System.Drawing.Point(0, 532)
         Me.ssMAIN.Name = StringTable.GetString702()
         Me.ssMAIN.Padding = New System.Windows.Forms.Padding(1, 0, 16, 0)
@@ -718,11 +718,11 @@ Partial Class MainForm
         Me.ssMAIN.TabIndex = 2
         Me.ssMAIN.Text = StringTable.GetString703()
         '
-        'tsslCLOCK
+        'FilePathLabel
         '
-        Me.tsslCLOCK.Name = StringTable.GetString704()
-        Me.tsslCLOCK.Size = New System.Drawing.Size(23, 17)
-        Me.tsslCLOCK.Text = StringTable.GetString251()
+        Me.FilePathLabel.Name = StringTable.GetString704()
+        Me.FilePathLabel.Size = New System.Drawing.Size(23, 17)
+        Me.FilePathLabel.Text = StringTable.GetString251()
         '
         'FileLabel
         '
@@ -780,7 +780,7 @@ Partial Class MainForm
     Friend WithEvents mnuWEBSITE As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsbCLOSE As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tsslCLOCK As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents FilePathLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents mnuTOOLS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTOOLS_CONFIG As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
@@ -815,7 +815,7 @@ Partial Class MainForm
     Friend WithEvents mnuCREATE_RANDOM_TASKS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuDEFAULT_TASKS As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tsbGANTT2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbGANTT As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsbSAVE As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsbLIST_RESOURCES As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsbTASKS_BOARD As System.Windows.Forms.ToolStripButton

@@ -150,7 +150,7 @@ Friend Partial Class MainForm
         AppState.CurrentFile = filename
 
         'Updates status bar
-        Me.tsslCLOCK.Text = filename
+        Me.FilePathLabel.Text = filename
 
         'Changes the title
         Me.Text = AppHelpers.BuildLabel() & StringTable.GetString519() & AppState.Project.Name & StringTable.GetString95() & AppState.CurrentFile & StringTable.GetString520()
@@ -258,7 +258,7 @@ Friend Partial Class MainForm
             AppState.CurrentFile = Filename
 
             'Updates status bar
-            Me.tsslCLOCK.Text = Filename
+            Me.FilePathLabel.Text = Filename
 
             ' The title is built after LoadProject, so Project.Name is the name from the opened
             ' file.
@@ -348,7 +348,7 @@ Friend Partial Class MainForm
         AppState.CurrentFile = strFileName
 
         'Aggiornamento barra di stato
-        Me.tsslCLOCK.Text = strFileName
+        Me.FilePathLabel.Text = strFileName
 
         'Cambiamento del titolo
         Me.Text = AppHelpers.BuildLabel() & StringTable.GetString519() & AppState.Project.Name & StringTable.GetString95() & AppState.CurrentFile & StringTable.GetString520()
@@ -432,7 +432,7 @@ Friend Partial Class MainForm
         AppState.CurrentFile = strFileName
 
         'Aggiornamento barra di stato
-        Me.tsslCLOCK.Text = strFileName
+        Me.FilePathLabel.Text = strFileName
 
         'Cambiamento del titolo
         Me.Text = AppHelpers.BuildLabel() & StringTable.GetString519() & AppState.Project.Name & StringTable.GetString95() & AppState.CurrentFile & StringTable.GetString520()
@@ -634,7 +634,7 @@ Friend Partial Class MainForm
         AppState.Project.Update(StringTable.GetString335())
     End Sub
 
-    Private Sub tsbGANTT2_Click(sender As Object, e As EventArgs) Handles tsbGANTT2.Click
+    Private Sub tsbGANTT_Click(sender As Object, e As EventArgs) Handles tsbGANTT.Click
 
         ' This has the same fallback as the other task views: with zero tasks the add-task form
         ' opens instead.
@@ -754,7 +754,7 @@ Friend Partial Class MainForm
         AppState.Project.Resources.Clear()
         AppState.CurrentFile = String.Empty
         ' CurrentFile is emptied, so the next Save goes through SaveProjectAs and asks for a name.
-        Me.tsslCLOCK.Text = String.Empty
+        Me.FilePathLabel.Text = String.Empty
         Me.Text = AppHelpers.BuildLabel()
 
         AppHelpers.OpenOrActivateForm(StringTable.GetString55(), True, True, StringTable.GetString81())

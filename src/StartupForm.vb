@@ -322,7 +322,7 @@ Partial Class StartupForm
         AppState.Project.Tasks.Clear()
         AppState.Project.Resources.Clear()
         AppState.CurrentFile = String.Empty
-        AppState.MainForm.tsslCLOCK.Text = String.Empty
+        AppState.MainForm.FilePathLabel.Text = String.Empty
         AppState.MainForm.Text = AppHelpers.BuildLabel()
         AppHelpers.OpenOrActivateForm(StringTable.GetString55(), True, True, StringTable.GetString81())
 
@@ -344,7 +344,7 @@ Partial Class StartupForm
         If lsFileName <> String.Empty Then
             AppHelpers.LoadProject(lsFileName, AppState.Project)
             AppState.CurrentFile = lsFileName
-            AppState.MainForm.tsslCLOCK.Text = lsFileName
+            AppState.MainForm.FilePathLabel.Text = lsFileName
             AppState.MainForm.Text = AppHelpers.BuildLabel() & StringTable.GetString519() & AppState.Project.Name & StringTable.GetString95() & AppState.CurrentFile & StringTable.GetString520()
             ' The file is queued and saved before the recent menu is rebuilt, so the rebuilt menu
             ' already lists it.
@@ -385,7 +385,7 @@ Partial Class StartupForm
             If lsFILENAME <> String.Empty Then
                 AppHelpers.LoadProject(lsFILENAME, AppState.Project)
                 AppState.CurrentFile = lsFILENAME
-                AppState.MainForm.tsslCLOCK.Text = lsFILENAME
+                AppState.MainForm.FilePathLabel.Text = lsFILENAME
                 AppState.MainForm.Text = AppHelpers.BuildLabel() & StringTable.GetString519() & AppState.Project.Name & StringTable.GetString95() & AppState.CurrentFile & StringTable.GetString520()
             Else
                 AppState.Project.Tasks.Clear()

@@ -31,7 +31,7 @@ Public Class ChartTests
         Dim main As MainForm = TestSupport.OpenMainForm()
         Dim start As Date = Date.Today
         AppState.Project.Tasks.AddRange({Task("Plan", 0, start, 3, 50), Task("Gate", 1, start.AddDays(4), 1, milestone:=True), Task("Build", 2, start.AddDays(1), 2)})
-        main.tsbGANTT2.PerformClick()
+        main.tsbGANTT.PerformClick()
         Dim gantt As GanttChartForm = TestSupport.OpenForm(Of GanttChartForm)()
         Dim chart As Chart = ChartOf(gantt)
         Dim bars As Series = chart.Series(0)

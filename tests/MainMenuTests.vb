@@ -11,7 +11,7 @@ Public Class MainMenuTests
         AppState.MainForm = New MainForm
         AppState.MainForm.Show()
         Assert.Equal("FromArgs", AppState.Project.Name)
-        Assert.Equal(file, AppState.MainForm.tsslCLOCK.Text)
+        Assert.Equal(file, AppState.MainForm.FilePathLabel.Text)
         Assert.Contains(file, AppState.MainForm.Text)
         Assert.Contains(file, AppState.RecentFileQueue)
         TestSupport.CloseForms()
@@ -26,7 +26,7 @@ Public Class MainMenuTests
         Assert.Empty(AppState.Project.Tasks)
         Assert.Empty(AppState.Project.Resources)
         Assert.Equal(String.Empty, AppState.CurrentFile)
-        Assert.Equal(String.Empty, main.tsslCLOCK.Text)
+        Assert.Equal(String.Empty, main.FilePathLabel.Text)
         Assert.NotNull(TestSupport.OpenForm(Of ProjectInfoForm)())
         TestSupport.CloseForms()
     End Sub
@@ -41,7 +41,7 @@ Public Class MainMenuTests
         main.mnuFILE_SAVE_AS.PerformClick()
         Assert.True(IO.File.Exists(file))
         Assert.Equal(file, AppState.CurrentFile)
-        Assert.Equal(file, main.tsslCLOCK.Text)
+        Assert.Equal(file, main.FilePathLabel.Text)
         Assert.Contains(main.mnuFILE_RECENTS.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = file)
 
         main.mnuFILE_NEW.PerformClick()

@@ -28,7 +28,7 @@ Public Class StartScreenTests
         TestSupport.Raise(home.LoadPanel)
         Assert.Equal("Opened", AppState.Project.Name)
         Assert.Equal(file, AppState.CurrentFile)
-        Assert.Equal(file, AppState.MainForm.tsslCLOCK.Text)
+        Assert.Equal(file, AppState.MainForm.FilePathLabel.Text)
         Assert.Contains(file, AppState.MainForm.Text)
         Assert.Contains(file, AppState.RecentFileQueue)
         Assert.Contains(AppState.MainForm.mnuFILE_RECENTS.DropDownItems.Cast(Of ToolStripItem), Function(i) i.Text = file)
