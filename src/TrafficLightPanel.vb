@@ -19,7 +19,7 @@ Class TrafficLightPanel
     ''' that must see both kinds of change needs both events.
     ''' </summary>
     Public Event StateChanged As EventHandler(Of StateChangedEventArgs)
-    Public Delegate Sub StatusChangedHandler(ByVal SortKey As String)
+    Public Delegate Sub StatusChangedHandler(ByVal status As String)
     Public Event StatusChanged As StatusChangedHandler
 
     Public Sub New()
