@@ -142,7 +142,7 @@ Partial Class StartupForm
     ''' <param name="ea"></param>
     ''' <remarks></remarks>
     Private Sub NewPanel_MouseClick(ByVal se As Object, ByVal ea As System.EventArgs) Handles NewPanel.Click
-        MYLOAD()
+        YOURNEW()
     End Sub
     ''' <summary>
     ''' 滑鼠經過變顏色
@@ -273,11 +273,11 @@ Partial Class StartupForm
     End Sub
 
     Private Sub NewPicture_Click(ByVal se As System.Object, ByVal ea As System.EventArgs) Handles NewPicture.Click
-        MYLOAD()
+        YOURNEW()
     End Sub
 
     Private Sub NewLabel_Click(ByVal se As System.Object, ByVal ea As System.EventArgs) Handles NewLabel.Click
-        MYLOAD()
+        YOURNEW()
     End Sub
 
     Private Sub LastPicture_Click(ByVal se As System.Object, ByVal ea As System.EventArgs) Handles LastPicture.Click
@@ -316,7 +316,7 @@ Partial Class StartupForm
     ''' 開新檔案
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub MYLOAD()
+    Private Sub YOURNEW()
         ' A new project starts with no tasks and no resources and with no current file, so the
         ' main title shows only the application label.
         AppState.Project.Tasks.Clear()
