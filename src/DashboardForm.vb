@@ -22,7 +22,7 @@ Friend Class DashboardForm
     Private _days As Integer = 0
 
 
-    Private _counter_complete As Integer = 0
+    Private _counter_register As Integer = 0
     'PROGETTI IN CORSO
     Private _counter_process As Integer = 0
     'PROGETTI CHIUSI
@@ -47,7 +47,7 @@ Friend Class DashboardForm
     Private Sub setDashboardValues()
         Me.chDASHBOARD.Series(0).Points.Clear()
         ' The colors below are set by index, so this order of points must match them.
-        Me.chDASHBOARD.Series(0).Points.AddXY(AppState.sTXT_INTERNATIONAL_TASK_STATUS_REGISTER, _counter_complete)
+        Me.chDASHBOARD.Series(0).Points.AddXY(AppState.sTXT_INTERNATIONAL_TASK_STATUS_REGISTER, _counter_register)
         Me.chDASHBOARD.Series(0).Points.AddXY(AppState.sTXT_INTERNATIONAL_TASK_STATUS_PROCESS, _counter_process)
         Me.chDASHBOARD.Series(0).Points.AddXY(AppState.sTXT_INTERNATIONAL_TASK_STATUS_CLOSE, _counter_closed)
         'AGGIUNGI COLORI
@@ -114,7 +114,7 @@ Friend Class DashboardForm
     ''' and costs set here.
     ''' </summary>
     Private Sub aNP_REFRESH_TASKS_STATUS()
-        _counter_complete = 0
+        _counter_register = 0
         _counter_process = 0
         _counter_closed = 0
         ' The total is added up in the loop below, so it must be zeroed here or every refresh
@@ -126,7 +126,7 @@ Friend Class DashboardForm
             ' Only the exact values 0, 25, 50, 75 and 100 are counted. Any other progress falls
             ' outside all three counters.
             If ofr.Progress = 0 Then
-                _counter_complete = _counter_complete + 1
+                _counter_register = _counter_register + 1
             ElseIf ofr.Progress = 25 Then
                 _counter_process = _counter_process + 1
             ElseIf ofr.Progress = 50 Then

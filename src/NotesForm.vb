@@ -2,7 +2,7 @@ Partial Friend Class NotesForm
     ''' <summary>
     ''' Index of the first character for the next printed page; 0 before a job starts.
     ''' </summary>
-    Dim MaxChars As Integer = 0
+    Dim NextPageStart As Integer = 0
 
     Private Sub NotesForm_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Me.Icon = AppIcons.NotesIcon
@@ -181,7 +181,7 @@ Partial Friend Class NotesForm
 
         ' Reset at the start of each job, so the preview pass and the later Print() pass both
         ' start at character 0.
-        MaxChars = 0
+        NextPageStart = 0
 
     End Sub
 
@@ -196,9 +196,9 @@ Partial Friend Class NotesForm
         ' FormatRange is expected to return the index of the first character not yet printed.
         ' Pages keep coming until that index reaches TextLength, so it must move forward on every
         ' page.
-        MaxChars = NotesEditor.FormatRange(False, e, MaxChars, NotesEditor.TextLength)
+        NextPageStart = NotesEditor.FormatRange(False, e, NextPageStart, NotesEditor.TextLength)
 
-        If MaxChars < NotesEditor.TextLength Then
+        If NextPageStart < NotesEditor.TextLength Then
 
             e.HasMorePages = True
 
